@@ -13,7 +13,7 @@ Partial Public Class Form2
     ''' Longest side, in pixels, used by GetMinPic1.
     ''' </summary>
     Const Int_SmallSize1 As Integer = 500
-    Private SoundPlayer As System.Media.SoundPlayer
+    Private SoundPlayer As New System.Media.SoundPlayer
 
     ''' <summary>
     ''' Runs on every keystroke. Each change opens a connection and writes the cleaned value at

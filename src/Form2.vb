@@ -14,7 +14,7 @@ Partial Public Class Form2
     ''' and otherwise the stored value is shown. If no such row exists, every control keeps its
     ''' designer value and LianXi keeps the text set below.
     ''' </summary>
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This is the default text. It is replaced only when Q120 holds a non-empty value.
         LianXi = "技术支持QQ：10000001 " & vbCrLf & "网站：www.lucky-draw.example 网店：shop.lucky-draw.example "
         Try
