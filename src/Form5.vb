@@ -19,9 +19,9 @@ Public Class Form5
         strSQL2.CommandText = "Select distinct Q11,Q6 From shuju order by Q11 desc"
         da1 = New OleDbDataAdapter(strSQL2)
         da1.Fill(ds1, "shuju")
-        ComboBox1.DataSource = ds1.Tables(0)
         ComboBox1.DisplayMember = "Q11"
         ComboBox1.ValueMember = "Q6"
+        ComboBox1.DataSource = ds1.Tables(0)
         cnn1.Close()
         cnn1 = Nothing
     End Sub
@@ -62,6 +62,7 @@ Public Class Form5
         cnn1 = Nothing
         Me.ShujuTableAdapter.Fill(Me.DbDataSet.shuju)
         DataGridView1.DataSource = Nothing
+        QiShu()
         MsgBox("数据已清空")
     End Sub
 
