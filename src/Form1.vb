@@ -16,7 +16,7 @@ Public Class Form1
 
     End Function
     Dim uint1, xiangmu1, kaifa2, wangcheng1, chenggong, KCDKeyStr, KeyStr, LianXi As String
-    Dim ZiQiDong, ZhuCeBool As Boolean
+    Dim ZiQiDong As Boolean : Friend ZhuCeBool As Boolean
     Dim JSQInt As Integer
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 

@@ -1,4 +1,20 @@
+Imports System.Data.OleDb
+Imports System.IO
 Public Class Form3
+
+    Dim Q As DataRow                  ' qnbase, read on opening
+    Dim JXB As DataTable              ' the prizes as Form2 lists them
+    Dim JX As DataRow                 ' the current prize; Nothing once the draw has ended
+    Dim QiShu, XingShi As String      ' q90, the period; 文字抽奖 or 图片抽奖
+    Dim JXIndex, YiChou As Integer    ' q91 and q92
+    Dim TuPianChou, GunDongZhong, BuJiang As Boolean
+    ' The entries: the lines of a text draw, or the paths of a picture draw's files.
+    Dim MingDan As New List(Of String)
+    Dim KeZhong, GunDong As List(Of Integer)   ' who can win; who is shown while rolling
+    Dim CaoWei As New List(Of Label)           ' the winner slots
+    Dim KaiShi As Date
+    Dim SuiJi As New Random
+    Private SoundPlayer As New System.Media.SoundPlayer
 
     ''' <summary>
     ''' Applies a font setting to a control as Form2 reads it: ten comma-separated fields, colour,
@@ -39,5 +55,270 @@ Public Class Form3
         target.Top = If(IsNumeric(top), CInt(top), 0)
         target.Left = If(IsNumeric(left), CInt(left), (target.Parent.ClientSize.Width - target.PreferredWidth) \ 2)
     End Sub
+
+    ''' <summary>
+    ''' Reads the settings and the prizes, and begins a period when no draw is under way (q91 NULL,
+    ''' "" or "-1"): q90 the present time, q91 and q92 0. Otherwise the draw goes on at prize q91.
+    ''' </summary>
+    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Q = BiaoGe("select * from qnbase where Q0=1").Rows(0)
+        JXB = BiaoGe("select * from jiangxiang order by Q8 asc,Q0 desc")
+        If Q("Q91").ToString = "" OrElse Q("Q91").ToString = "-1" Then
+            QiShu = Format(Now, "yyyy-MM-dd HH:mm:ss")
+            ZhiXing("update qnbase set [q90]=?,[q91]='0',[q92]='0' where [q0]=1", QiShu)
+        Else
+            QiShu = Q("Q90").ToString
+            JXIndex = CInt(Q("Q91"))
+            YiChou = Shu(Q("Q92"), 0)
+        End If
+        TuPianChou = Q("Q119").ToString = "1"
+        XingShi = If(TuPianChou, "图片抽奖", "文字抽奖")
+        XianShiJiang()
+    End Sub
+
+    Private Sub Form3_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        SoundPlayer.Stop()
+    End Sub
+
+    Private Sub Form3_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        Select Case e.KeyCode
+            Case Keys.Enter, Keys.Space
+                ChouJiang()
+            Case Keys.F2
+                If Not GunDongZhong Then XiaYiJiang()
+            Case Keys.F4
+                '临时补奖: the next start and stop draw one more than Q18
+                BuJiang = True
+            Case Keys.F5
+                If Not GunDongZhong Then JianCaoWei(0)
+            Case Keys.F7
+                If Not GunDongZhong Then JieGuo()
+            Case Keys.F8
+                JieGuoYe()
+            Case Keys.Escape
+                Close()
+        End Select
+    End Sub
+
+    ''' <summary>Enter: stops a rolling draw, moves on from a full prize, or starts the draw.</summary>
+    Sub ChouJiang()
+        If GunDongZhong Then
+            ' 抽奖保护时间间隔: a stop sooner than q145 seconds after the start is ignored.
+            If (Now - KaiShi).TotalSeconds >= Shu(Q("Q145"), 0) Then TingZhi()
+        ElseIf JX Is Nothing Then
+            MsgBox(ZhuangTaiWenZi())
+        ElseIf YiChou >= Shu(JX("Q18"), 0) + If(BuJiang, 1, 0) Then
+            XiaYiJiang()
+        Else
+            KaiShiGunDong()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Reads the entries that q3 names and starts rolling them through as many slots as this stop
+    ''' draws. In trial mode only the first 30 entries take part; unless q16 allows it, an entry that
+    ''' has won in this period cannot win again.
+    ''' </summary>
+    Sub KaiShiGunDong()
+        Dim lu As String = Application.StartupPath & "/" & Q("Q3").ToString
+        MingDan.Clear()
+        If TuPianChou Then
+            If Directory.Exists(lu) Then MingDan.AddRange(Directory.GetFiles(lu).Where(Function(f) {".jpg", ".jpeg", ".png", ".bmp", ".gif"}.Contains(Path.GetExtension(f).ToLower)).OrderBy(Function(f) f))
+        ElseIf File.Exists(lu) Then
+            MingDan.AddRange(File.ReadAllLines(lu).Where(Function(s) s.Trim <> ""))
+        End If
+        If Not My.Forms.Form1.ZhuCeBool AndAlso MingDan.Count > 30 Then MingDan.RemoveRange(30, MingDan.Count - 30)
+        If MingDan.Count = 0 Then
+            MsgBox("抽奖名单不存在或为空，请先在抽奖设置中设置抽奖名单。")
+            Exit Sub
+        End If
+        Dim zhong As New List(Of String)
+        If Q("Q16").ToString <> "允许重复中奖" Then
+            For Each r As DataRow In BiaoGe("select Q4 from shuju where Q11=?", QiShu).Rows
+                zhong.Add(r("Q4").ToString)
+            Next
+        End If
+        KeZhong = Enumerable.Range(0, MingDan.Count).Where(Function(k) Not zhong.Contains(MingZi(k))).ToList
+        If KeZhong.Count = 0 Then
+            MsgBox("名单中的号码都已中奖。")
+            Exit Sub
+        End If
+        GunDong = If(Q("Q144").ToString = "剩余", KeZhong, Enumerable.Range(0, MingDan.Count).ToList)
+        JianCaoWei(Math.Min(Shu(JX("Q19"), 1), Shu(JX("Q18"), 0) + If(BuJiang, 1, 0) - YiChou))
+        Timer1.Interval = Shu(Q("Q15"), 180)
+        Timer1.Start()
+        KaiShi = Now
+        GunDongZhong = True
+        PlayFile(Q("Q17").ToString)
+    End Sub
+
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        For i As Integer = 0 To CaoWei.Count - 1
+            Dim k As Integer = GunDong(SuiJi.Next(GunDong.Count))
+            TianChong(i, MingZi(k), MingDan(k))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Draws the winners at random among those that can win, shows them, records one shuju row each
+    ''' (Q7 the round: this prize's stops in the period) and adds their number to q92.
+    ''' </summary>
+    Sub TingZhi()
+        Timer1.Stop()
+        GunDongZhong = False
+        Dim n As Integer = Math.Min(CaoWei.Count, KeZhong.Count)
+        If n < CaoWei.Count Then JianCaoWei(n)
+        Dim lun As Integer = BiaoGe("select distinct Q7 from shuju where Q11=? and Q2=?", QiShu, JX("Q1").ToString).Rows.Count + 1
+        Dim shi As String = Format(Now, "yyyy-MM-dd HH:mm:ss")
+        For i As Integer = 0 To n - 1
+            ' The first i places of KeZhong hold the winners drawn so far, so none is drawn twice.
+            Dim j As Integer = SuiJi.Next(i, KeZhong.Count)
+            Dim k As Integer = KeZhong(j)
+            KeZhong(j) = KeZhong(i)
+            KeZhong(i) = k
+            TianChong(i, MingZi(k), MingDan(k))
+            ZhiXing("insert into shuju ([q2],[q3],[q4],[q5],[q6],[q7],[q10],[q11]) values (?,?,?,?,?,?,?,?)", JX("Q1").ToString, shi, MingZi(k), If(TuPianChou, MingDan(k), ""), XingShi, CStr(lun), JX("Q25").ToString, QiShu)
+        Next
+        YiChou += n
+        BuJiang = False
+        ZhiXing("update qnbase set [q92]=? where [q0]=1", CStr(YiChou))
+        PlayFile(Q("Q8").ToString)
+        ' The last prize full ends the draw: q93 shows the result page, after a message when q94 asks.
+        If YiChou >= Shu(JX("Q18"), 0) AndAlso JXIndex = JXB.Rows.Count - 1 AndAlso Q("Q93").ToString = "0" Then
+            If Q("Q94").ToString = "0" Then MsgBox("[" & QiShu & "]抽奖活动已结束。")
+            JieGuoYe()
+        End If
+    End Sub
+
+    ''' <summary>F2: the next prize (q91 + 1, q92 0); after the last one q91 is "-2", the draw ended.</summary>
+    Sub XiaYiJiang()
+        If JX Is Nothing Then Exit Sub
+        JXIndex += 1
+        If JXIndex >= JXB.Rows.Count Then JXIndex = -2
+        YiChou = 0
+        BuJiang = False
+        ZhiXing("update qnbase set [q91]=?,[q92]='0' where [q0]=1", CStr(JXIndex))
+        JianCaoWei(0)
+        XianShiJiang()
+    End Sub
+
+    ''' <summary>F7: the current prize's winners of this period.</summary>
+    Sub JieGuo()
+        If JX Is Nothing Then Exit Sub
+        Dim t As DataTable = BiaoGe("select Q4,Q5 from shuju where Q11=? and Q2=? order by Q0", QiShu, JX("Q1").ToString)
+        JianCaoWei(t.Rows.Count)
+        For i As Integer = 0 To t.Rows.Count - 1
+            TianChong(i, t.Rows(i)("Q4").ToString, t.Rows(i)("Q5").ToString)
+        Next
+    End Sub
+
+    ''' <summary>F8: the result page for this period, told by shuju/Config.txt as Form5 writes it.</summary>
+    Sub JieGuoYe()
+        Dim sw As New System.IO.StreamWriter(Application.StartupPath & "/shuju/Config.txt", False, System.Text.Encoding.UTF8)
+        sw.Write(QiShu & vbCrLf & XingShi)
+        sw.Close()
+        sw.Dispose()
+        Form8.Show()
+    End Sub
+
+    Sub XianShiJiang()
+        JX = If(JXIndex >= 0 AndAlso JXIndex < JXB.Rows.Count, JXB.Rows(JXIndex), Nothing)
+        If JX Is Nothing Then
+            LJiang.Visible = False
+        Else
+            ShowText(LJiang, "0", JX("Q1"), DBNull.Value, 60, "")
+        End If
+    End Sub
+
+    ''' <summary>The progress in Form2's words (its LZhuangTai).</summary>
+    Function ZhuangTaiWenZi() As String
+        If JX Is Nothing Then Return "[" & QiShu & "]抽奖活动已结束。"
+        Return "[" & QiShu & "]期抽奖正在进行，【" & JX("Q1").ToString & "】已经抽取" & YiChou & "名。"
+    End Function
+
+    ''' <summary>Makes n empty winner slots below the prize name.</summary>
+    Sub JianCaoWei(ByVal n As Integer)
+        For Each c As Label In CaoWei
+            Controls.Remove(c)
+            c.Dispose()
+        Next
+        CaoWei.Clear()
+        For i As Integer = 0 To n - 1
+            Dim c As New Label With {.AutoSize = False, .TextAlign = ContentAlignment.MiddleCenter, .BackColor = Color.Transparent}
+            ApplyFont(c, DBNull.Value)
+            c.SetBounds(0, LJiang.Bottom + 20 + i * c.Font.Height, ClientSize.Width, c.Font.Height)
+            Controls.Add(c)
+            CaoWei.Add(c)
+        Next
+    End Sub
+
+    Sub TianChong(ByVal i As Integer, ByVal mingZi As String, ByVal lu As String)
+        CaoWei(i).Text = YinCang(mingZi)
+    End Sub
+
+    ''' <summary>An entry's name: the line, or the picture's file name without its extension.</summary>
+    Function MingZi(ByVal k As Integer) As String
+        Return If(TuPianChou, Path.GetFileNameWithoutExtension(MingDan(k)), MingDan(k))
+    End Function
+
+    ''' <summary>隐藏号码位: with q5 "0", characters q6 to q7 of a shown text become *.</summary>
+    Function YinCang(ByVal s As String) As String
+        If Q("Q5").ToString <> "0" Then Return s
+        Dim c() As Char = s.ToCharArray
+        For i As Integer = Math.Max(1, Shu(Q("Q6"), 0)) To Math.Min(c.Length, Shu(Q("Q7"), 0))
+            c(i - 1) = "*"c
+        Next
+        Return New String(c)
+    End Function
+
+    ''' <summary>A number setting; NULL, "" or other text gives the default.</summary>
+    Shared Function Shu(ByVal v As Object, ByVal d As Integer) As Integer
+        Return If(IsNumeric(v), CInt(v), d)
+    End Function
+
+    ''' <summary>Plays a wav file as Form2's PlayFile does, relative to the program folder.</summary>
+    Sub PlayFile(ByVal WavPath As String)
+        If WavPath = "" Then
+            SoundPlayer.Stop()
+            Exit Sub
+        End If
+        SoundPlayer.SoundLocation = Application.StartupPath & "/" & WavPath
+        Try
+            SoundPlayer.Load()
+            SoundPlayer.Play()
+        Catch ex As Exception
+            SoundPlayer.Stop()
+        End Try
+    End Sub
+
+    Function BiaoGe(ByVal sql As String, ByVal ParamArray zhi() As Object) As DataTable
+        Dim cn As New OleDbConnection(DB_CnStr())
+        cn.Open()
+        Dim cmd As New OleDbCommand(sql, cn)
+        For Each v As Object In zhi
+            cmd.Parameters.AddWithValue("?", v)
+        Next
+        Dim t As New DataTable
+        Dim da As New OleDbDataAdapter(cmd)
+        da.Fill(t)
+        cn.Close()
+        Return t
+    End Function
+
+    Sub ZhiXing(ByVal sql As String, ByVal ParamArray zhi() As Object)
+        Dim cn As New OleDbConnection(DB_CnStr())
+        cn.Open()
+        Dim cmd As New OleDbCommand(sql, cn)
+        For Each v As Object In zhi
+            cmd.Parameters.AddWithValue("?", v)
+        Next
+        cmd.ExecuteNonQuery()
+        cn.Close()
+    End Sub
+
+    Public Function DB_CnStr() As String
+        '连接 Access 的连接字符串
+        DB_CnStr = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "./db.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
+    End Function
 
 End Class

@@ -1,0 +1,145 @@
+Public Class Form3Tests
+
+    Private Shared Sub Press(ByVal draw As Form, ByVal key As Keys)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(draw, {New KeyEventArgs(key)})
+        Ui.Pump()
+    End Sub
+
+    Private Shared Sub List(ByVal count As Integer)
+        File.WriteAllLines(Path.Combine(Ui.Folder(), "shuju", "hao.txt"), Enumerable.Range(1001, count).Select(Function(i) CStr(i)))
+    End Sub
+
+    Private Shared Function Slots(ByVal draw As Form, ByVal pattern As String) As List(Of String)
+        Return Ui.AllControls(draw).OfType(Of Label).Select(Function(l) l.Text).Where(Function(t) t Like pattern).ToList()
+    End Function
+
+    <Fact>
+    Public Sub DrawsFromForm1InTrialModeAndRecordsTheWinners()
+        Ui.Run(Sub()
+                   List(40)
+                   Ui.Query("update jiangxiang set Q1='一等奖', Q18='5', Q19='3', Q25='电视'")
+                   Ui.Query("insert into jiangxiang (Q1, Q8, Q18, Q19) values ('二等奖', 1, '2', '2')")
+                   Dim main As Form1 = My.Forms.Form1
+                   main.Show()
+                   Ui.Pump()
+                   main.Button2.PerformClick()
+                   Ui.Pump()
+                   Dim draw As Form3 = My.Forms.Form3
+                   Dim period As String = Ui.Query("select Q90 from qnbase")
+                   For Each drawn As String In {"3", "5"}
+                       Press(draw, Keys.Enter)
+                       Ui.Pump(400)
+                       Press(draw, Keys.Space)
+                       Assert.Equal(drawn, Ui.Query("select Q92 from qnbase"))
+                   Next
+                   Assert.Equal(5L, Ui.Query("select count(distinct Q4) from shuju where Q4 between '1001' and '1030' and Q11='" & period & "'"))
+                   Assert.Equal("1,1,1,2,2", Ui.Query("select group_concat(Q7) from (select Q7 from shuju order by Q0)"))
+                   Assert.Equal("一等奖|文字抽奖|电视", Ui.Query("select distinct Q2||'|'||Q6||'|'||Q10 from shuju"))
+                   Assert.Equal(2, Slots(draw, "10##").Count)
+                   My.Forms.Form2.Show()
+                   Ui.Pump()
+                   Assert.Equal("[" & period & "]期抽奖正在进行，【一等奖】已经抽取5名。", My.Forms.Form2.LZhuangTai.Text)
+                   Press(draw, Keys.F2)
+                   Assert.Equal("1|0", Ui.Query("select Q91||'|'||Q92 from qnbase"))
+                   My.Forms.Form5.Show()
+                   Ui.Pump()
+                   Assert.Equal(period, My.Forms.Form5.ComboBox1.Text)
+                   My.Forms.Form5.LieBiao() ' as picking the period in the list does
+                   Assert.Equal(5, CType(My.Forms.Form5.DataGridView1.DataSource, DataTable).Rows.Count)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LeavesOutPastWinnersRollsTheRestAndMasksDigits()
+        Ui.Run(Sub()
+                   List(5)
+                   Ui.Query("update qnbase set Q90='P', Q91='0', Q92='1', Q5='0', Q6='2', Q7='3', Q144='剩余'")
+                   Ui.Query("update jiangxiang set Q18='5', Q19='5'")
+                   Ui.Query("insert into shuju (Q2, Q4, Q7, Q11) values ('新奖项', '1001', '1', 'P')")
+                   Dim draw As Form3 = My.Forms.Form3
+                   draw.Show()
+                   Ui.Pump()
+                   Press(draw, Keys.Enter)
+                   Ui.Pump(600)
+                   Assert.Equal(4, Slots(draw, "1[*][*][2-5]").Count)
+                   Press(draw, Keys.Enter)
+                   Assert.Equal("1002,1003,1004,1005", Ui.Query("select group_concat(Q4) from (select Q4 from shuju where Q7='2' order by Q4)"))
+                   Assert.Equal("5", Ui.Query("select Q92 from qnbase"))
+                   Press(draw, Keys.F5)
+                   Assert.Empty(Slots(draw, "1*"))
+                   Press(draw, Keys.F7)
+                   Assert.Equal(5, Slots(draw, "1[*][*]#").Count)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AllowsRepeatWinnersAnExtraWinnerAndEndsAfterTheLastPrize()
+        Ui.Run(Sub()
+                   List(1)
+                   Ui.Query("update qnbase set Q16='允许重复中奖'")
+                   Dim draw As Form3 = My.Forms.Form3
+                   draw.Show()
+                   Ui.Pump()
+                   For Each key As Keys In {Keys.Enter, Keys.Enter, Keys.F4, Keys.Enter, Keys.Enter}
+                       Press(draw, key)
+                   Next
+                   Assert.Equal("1001,1001", Ui.Query("select group_concat(Q4) from shuju"))
+                   Assert.Equal("2", Ui.Query("select Q92 from qnbase"))
+                   Press(draw, Keys.Enter)
+                   Assert.Equal("-2", Ui.Query("select Q91 from qnbase"))
+                   Press(draw, Keys.Enter)
+                   Assert.Contains(Ui.Messages, Function(m) m.Contains("抽奖活动已结束"))
+                   Assert.Equal(2L, Ui.Query("select count(*) from shuju"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RefusesAMissingListAndAStopWithinTheProtectionTime()
+        Ui.Run(Sub()
+                   Ui.Query("update qnbase set Q3='shuju/none.txt'")
+                   Dim draw As Form3 = My.Forms.Form3
+                   draw.Show()
+                   Ui.Pump()
+                   Press(draw, Keys.Enter)
+                   Ui.Pump(300)
+                   Assert.Contains(Ui.Messages, Function(m) m.Contains("抽奖名单不存在或为空"))
+                   draw.Close()
+                   List(3)
+                   Ui.Query("update qnbase set Q3='shuju/hao.txt', Q145='1'")
+                   draw = My.Forms.Form3
+                   draw.Show()
+                   Ui.Pump()
+                   Press(draw, Keys.Enter)
+                   Press(draw, Keys.Enter)
+                   Assert.Equal(0L, Ui.Query("select count(*) from shuju"))
+                   Ui.Pump(1100)
+                   Press(draw, Keys.Enter)
+                   Assert.Equal(1L, Ui.Query("select count(*) from shuju"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DrawsPicturesByFileNameAndShowsTheResultPageAtTheEnd()
+        Ui.Run(Sub()
+                   For Each name As String In {"a.png", "b.jpg"}
+                       Using b As New Bitmap(8, 8)
+                           b.Save(Path.Combine(Ui.Folder(), "shuju", "tu", name))
+                       End Using
+                   Next
+                   File.WriteAllText(Path.Combine(Ui.Folder(), "shuju", "tu", "c.txt"), "")
+                   Ui.Query("update qnbase set Q119='1', Q3='/shuju/tu/', Q93='0', Q94='0'")
+                   Ui.Query("update jiangxiang set Q18='2', Q19='3'")
+                   Dim draw As Form3 = My.Forms.Form3
+                   draw.Show()
+                   Ui.Pump()
+                   Press(draw, Keys.Enter)
+                   Press(draw, Keys.Enter)
+                   Ui.Pump(300)
+                   Assert.Equal("a|a.png|图片抽奖,b|b.jpg|图片抽奖", Ui.Query("select group_concat(Q4||'|'||substr(Q5,-5)||'|'||Q6) from (select * from shuju order by Q4)"))
+                   Assert.Contains(Ui.Messages, Function(m) m.Contains("抽奖活动已结束"))
+                   Assert.Equal(Ui.Query("select Q90 from qnbase") & vbCrLf & "图片抽奖", File.ReadAllText(Path.Combine(Ui.Folder(), "shuju", "Config.txt")))
+                   Assert.Contains(Application.OpenForms.Cast(Of Form), Function(f) TypeOf f Is Form8)
+               End Sub)
+    End Sub
+
+End Class
