@@ -128,7 +128,7 @@ Public Class Form3Tests
                    Next
                    File.WriteAllText(Path.Combine(Ui.Folder(), "shuju", "tu", "c.txt"), "")
                    Ui.Query("update qnbase set Q119='1', Q3='/shuju/tu/', Q93='0', Q94='0'")
-                   Ui.Query("update jiangxiang set Q18='2', Q19='3'")
+                   Ui.Query("update jiangxiang set Q18='2', Q19='3', Q43='50', Q44='60', Q45='固定尺寸'")
                    Dim draw As Form3 = My.Forms.Form3
                    draw.Show()
                    Ui.Pump()
@@ -136,9 +136,83 @@ Public Class Form3Tests
                    Press(draw, Keys.Enter)
                    Ui.Pump(300)
                    Assert.Equal("a|a.png|图片抽奖,b|b.jpg|图片抽奖", Ui.Query("select group_concat(Q4||'|'||substr(Q5,-5)||'|'||Q6) from (select * from shuju order by Q4)"))
+                   Assert.Equal(2, Ui.AllControls(draw).OfType(Of PictureBox).Count(Function(p) p.Image IsNot Nothing AndAlso p.Size = New Size(50, 60) AndAlso p.SizeMode = PictureBoxSizeMode.StretchImage))
+                   Assert.Equal(2, Slots(draw, "[ab]").Count)
                    Assert.Contains(Ui.Messages, Function(m) m.Contains("抽奖活动已结束"))
                    Assert.Equal(Ui.Query("select Q90 from qnbase") & vbCrLf & "图片抽奖", File.ReadAllText(Path.Combine(Ui.Folder(), "shuju", "Config.txt")))
                    Assert.Contains(Application.OpenForms.Cast(Of Form), Function(f) TypeOf f Is Form8)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ShowsWhatTheSettingsWindowSetsAndTheCover()
+        Ui.Run(Sub()
+                   List(5)
+                   Dim settings As Form2 = My.Forms.Form2
+                   settings.Show()
+                   Ui.Pump()
+                   settings.T20.Text = "年会抽奖"
+                   settings.T146.Checked = True
+                   settings.T23.Text = "30"
+                   settings.T25.Text = "副标题"
+                   settings.T147.Checked = True
+                   settings.T28.Text = "120"
+                   settings.T29.Text = "40"
+                   settings.T82.Checked = True
+                   settings.T86.Text = "300"
+                   settings.T105.Checked = True
+                   settings.T109.Text = "封面标题"
+                   settings.T148.Checked = True
+                   settings.TJ18.Value = 3
+                   settings.TJ19.Value = 3
+                   settings.TJ20.Value = 3
+                   settings.TJ16.Text = "200"
+                   settings.Close()
+                   Ui.Query("update qnbase set Q21='#FF0000,宋体,30,3,134,0,1,0,0,0'")
+                   Dim draw As Form3 = My.Forms.Form3
+                   draw.Show()
+                   Ui.Pump()
+                   Assert.True(draw.PanelFengMian.Visible)
+                   Assert.Equal("封面标题", draw.LFengMianZhu.Text)
+                   Press(draw, Keys.Enter)
+                   Assert.False(draw.PanelFengMian.Visible)
+                   Dim title As Label = draw.LZhuBiaoTi
+                   Assert.True(title.Visible)
+                   Assert.Equal("年会抽奖", title.Text)
+                   Assert.Equal(Color.Red.ToArgb(), title.ForeColor.ToArgb())
+                   Assert.Equal(30.0F, title.Font.Size)
+                   Assert.True(title.Font.Bold)
+                   Assert.Equal(New Point((draw.ClientSize.Width - title.Width) \ 2, 30), title.Location)
+                   Assert.Equal(New Point(40, 120), draw.LFuBiaoTi.Location)
+                   Assert.Equal(300, draw.LZhuangTai.Top)
+                   Press(draw, Keys.Enter)
+                   Press(draw, Keys.Enter)
+                   Dim slots As List(Of Label) = Ui.AllControls(draw).OfType(Of Label).Where(Function(l) l.Text Like "10##").ToList()
+                   Assert.Equal(3, slots.Select(Function(l) l.Left).Distinct().Count)
+                   Assert.All(slots, Sub(l) Assert.Equal(200, l.Top))
+                   Assert.Equal("[" & Ui.Query("select Q90 from qnbase") & "]期抽奖正在进行，【新奖项】已经抽取3名。", draw.LZhuangTai.Text)
+                   Assert.True(draw.LZhuangTai.Visible)
+                   Press(draw, Keys.F1)
+                   Assert.True(draw.PanelFengMian.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TakesTheSetSizeOffFullScreenAndClosesTheTickerPast30()
+        Ui.Run(Sub()
+                   List(3)
+                   Ui.Query("update qnbase set Q13='1', Q42='500', Q43='400', Q76='0', Q101='中奖名单：', Q90='P', Q91='0', Q92='0'")
+                   Ui.Query("with recursive n(i) as (select 1 union all select i+1 from n where i<30) insert into shuju (Q2, Q4, Q11) select '奖', 'x'||i, 'P' from n")
+                   Dim draw As Form3 = My.Forms.Form3
+                   draw.Show()
+                   Ui.Pump()
+                   Assert.Equal(New Size(500, 400), draw.Size)
+                   Assert.NotEqual(FormBorderStyle.None, draw.FormBorderStyle)
+                   Assert.True(draw.PanelGunDong.Visible)
+                   Assert.StartsWith("中奖名单：", draw.LGunDong.Text)
+                   Press(draw, Keys.Enter)
+                   Press(draw, Keys.Enter)
+                   Assert.False(draw.PanelGunDong.Visible)
                End Sub)
     End Sub
 
