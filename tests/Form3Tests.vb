@@ -41,6 +41,8 @@ Public Class Form3Tests
                    Assert.Equal("[" & period & "]期抽奖正在进行，【一等奖】已经抽取5名。", My.Forms.Form2.LZhuangTai.Text)
                    Press(draw, Keys.F2)
                    Assert.Equal("1|0", Ui.Query("select Q91||'|'||Q92 from qnbase"))
+                   Press(draw, Keys.F8)
+                   Assert.Equal(period & vbCrLf & "文字抽奖", File.ReadAllText(Path.Combine(Ui.Folder(), "shuju", "Config.txt")))
                    My.Forms.Form5.Show()
                    Ui.Pump()
                    Assert.Equal(period, My.Forms.Form5.ComboBox1.Text)
