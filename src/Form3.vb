@@ -177,7 +177,8 @@ Public Class Form3
         Dim lu As String = Application.StartupPath & "/" & Q("Q3").ToString
         MingDan.Clear()
         If TuPianChou Then
-            If Directory.Exists(lu) Then MingDan.AddRange(Directory.GetFiles(lu).Where(Function(f) {".jpg", ".jpeg", ".png", ".bmp", ".gif"}.Contains(Path.GetExtension(f).ToLower)).OrderBy(Function(f) f))
+            ' Each picture by its path under the program folder, as shuju.Q5 records it.
+            If Directory.Exists(lu) Then MingDan.AddRange(Directory.GetFiles(lu).Where(Function(f) {".jpg", ".jpeg", ".png", ".bmp", ".gif"}.Contains(Path.GetExtension(f).ToLower)).OrderBy(Function(f) f).Select(Function(f) Q("Q3").ToString.TrimEnd("/"c) & "/" & Path.GetFileName(f)))
         ElseIf File.Exists(lu) Then
             MingDan.AddRange(File.ReadAllLines(lu).Where(Function(s) s.Trim <> ""))
         End If
@@ -399,7 +400,7 @@ Public Class Form3
     ''' <summary>A picture file relative to the program folder; Nothing when it is missing or fails.</summary>
     Function TuPian(ByVal lu As Object) As Image
         Try
-            Return Image.FromFile(Path.Combine(Application.StartupPath, lu.ToString))
+            Return Image.FromFile(Application.StartupPath & "/" & lu.ToString)
         Catch ex As Exception
             Return Nothing
         End Try

@@ -137,7 +137,7 @@ Public Class Form3Tests
                    Press(draw, Keys.Enter)
                    Press(draw, Keys.Enter)
                    Ui.Pump(300)
-                   Assert.Equal("a|a.png|图片抽奖,b|b.jpg|图片抽奖", Ui.Query("select group_concat(Q4||'|'||substr(Q5,-5)||'|'||Q6) from (select * from shuju order by Q4)"))
+                   Assert.Equal("a|/shuju/tu/a.png|图片抽奖,b|/shuju/tu/b.jpg|图片抽奖", Ui.Query("select group_concat(Q4||'|'||Q5||'|'||Q6) from (select * from shuju order by Q4)"))
                    Assert.Equal(2, Ui.AllControls(draw).OfType(Of PictureBox).Count(Function(p) p.Image IsNot Nothing AndAlso p.Size = New Size(50, 60) AndAlso p.SizeMode = PictureBoxSizeMode.StretchImage))
                    Assert.Equal(2, Slots(draw, "[ab]").Count)
                    Assert.Contains(Ui.Messages, Function(m) m.Contains("抽奖活动已结束"))
