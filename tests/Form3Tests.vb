@@ -46,7 +46,6 @@ Public Class Form3Tests
                    My.Forms.Form5.Show()
                    Ui.Pump()
                    Assert.Equal(period, My.Forms.Form5.ComboBox1.Text)
-                   My.Forms.Form5.LieBiao() ' as picking the period in the list does
                    Assert.Equal(5, CType(My.Forms.Form5.DataGridView1.DataSource, DataTable).Rows.Count)
                End Sub)
     End Sub
