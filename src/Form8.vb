@@ -14,7 +14,7 @@ Public Class Form8
             Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
             Me.Bounds = Screen.PrimaryScreen.Bounds
         Else
-            Me.Size = New Size(Num(rs("Q47"), Me.Width), Num(rs("Q48"), Me.Height))
+            Me.Size = New Size(Form3.Shu(rs("Q47"), Me.Width), Form3.Shu(rs("Q48"), Me.Height))
         End If
         Try
             Me.BackgroundImage = Image.FromFile(Application.StartupPath & "/" & rs("Q49").ToString)
@@ -46,17 +46,17 @@ Public Class Form8
         Form3.ShowText(Label5, rs("Q63"), "抽奖日期：" & Split(Config(0), " ")(0), rs("Q64"), rs("Q65"), rs("Q66"))
         Try
             PictureBox1.Image = Image.FromFile(Application.StartupPath & "/" & rs("Q128").ToString)
-            PictureBox1.Size = New Size(Num(rs("Q129"), PictureBox1.Image.Width), Num(rs("Q130"), PictureBox1.Image.Height))
-            PictureBox1.Top = Num(rs("Q131"), 0)
-            PictureBox1.Left = Num(rs("Q132"), (Me.ClientSize.Width - PictureBox1.Width) \ 2)
+            PictureBox1.Size = New Size(Form3.Shu(rs("Q129"), PictureBox1.Image.Width), Form3.Shu(rs("Q130"), PictureBox1.Image.Height))
+            PictureBox1.Top = Form3.Shu(rs("Q131"), 0)
+            PictureBox1.Left = Form3.Shu(rs("Q132"), (Me.ClientSize.Width - PictureBox1.Width) \ 2)
             PictureBox1.Visible = rs("Q127").ToString = "0"
         Catch ex As Exception
 
         End Try
 
-        Panel1.Size = New Size(Num(rs("Q53"), Me.ClientSize.Width), Num(rs("Q54"), Me.ClientSize.Height))
-        Panel1.Top = Num(rs("Q55"), 0)
-        Panel1.Left = Num(rs("Q56"), (Me.ClientSize.Width - Panel1.Width) \ 2)
+        Panel1.Size = New Size(Form3.Shu(rs("Q53"), Me.ClientSize.Width), Form3.Shu(rs("Q54"), Me.ClientSize.Height))
+        Panel1.Top = Form3.Shu(rs("Q55"), 0)
+        Panel1.Left = Form3.Shu(rs("Q56"), (Me.ClientSize.Width - Panel1.Width) \ 2)
         Panel2.Width = Panel1.Width
         ZiTi = rs("Q103")
         TuPian = Config(1) = "图片抽奖"
@@ -74,7 +74,7 @@ Public Class Form8
         End If
         ' Q142 checked (NULL or not "1"): the list scrolls a line every Q52 milliseconds.
         GunDong = rs("Q142").ToString <> "1"
-        Timer1.Interval = Num(rs("Q52"), 600)
+        Timer1.Interval = Form3.Shu(rs("Q52"), 600)
         Timer1.Enabled = GunDong
     End Sub
 
@@ -133,11 +133,6 @@ Public Class Form8
     Private Sub Form8_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         SoundPlayer.Stop()
     End Sub
-
-    ''' <summary>A setting's whole number, or the default when it holds none (NULL or "").</summary>
-    Function Num(ByVal value As Object, ByVal def As Integer) As Integer
-        If IsNumeric(value) Then Return CInt(value) Else Return def
-    End Function
 
     ''' <summary>The rows of a query; values fill its ? parameters in order.</summary>
     Function Biao(ByVal sql As String, ByVal ParamArray values() As Object) As DataTable
