@@ -457,7 +457,8 @@ Public Class Form3
         End Try
     End Sub
 
-    Function BiaoGe(ByVal sql As String, ByVal ParamArray zhi() As Object) As DataTable
+    ''' <summary>The rows of a query; values fill its ? parameters in order. The result page reads through it too.</summary>
+    Shared Function BiaoGe(ByVal sql As String, ByVal ParamArray zhi() As Object) As DataTable
         Dim cn As New OleDbConnection(DB_CnStr())
         cn.Open()
         Dim cmd As New OleDbCommand(sql, cn)
@@ -482,7 +483,7 @@ Public Class Form3
         cn.Close()
     End Sub
 
-    Public Function DB_CnStr() As String
+    Public Shared Function DB_CnStr() As String
         '连接 Access 的连接字符串
         DB_CnStr = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "./db.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
     End Function

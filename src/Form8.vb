@@ -9,7 +9,7 @@ Public Class Form8
     Private Sub Form8_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Form5 and the draw screen write the period on line one and the draw form on line two.
         Dim Config() As String = Split(System.IO.File.ReadAllText(Application.StartupPath & "/shuju/Config.txt"), vbCrLf)
-        Dim rs As DataRow = Biao("select * from qnbase where Q0=1").Rows(0)
+        Dim rs As DataRow = Form3.BiaoGe("select * from qnbase where Q0=1").Rows(0)
         If rs("Q46").ToString = "0" Then
             Me.FormBorderStyle = Windows.Forms.FormBorderStyle.None
             Me.Bounds = Screen.PrimaryScreen.Bounds
@@ -62,8 +62,8 @@ Public Class Form8
         TuPian = Config(1) = "图片抽奖"
         ' Winners are grouped by prize (shuju.Q2 is jiangxiang.Q1) in the prize list's order; prizes
         ' no longer in the list come last.
-        Dim JiangXiang As List(Of String) = Biao("select Q1 from jiangxiang order by Q8 asc, Q0 desc").Rows.Cast(Of DataRow).Select(Function(r) r("Q1").ToString).ToList
-        Dim ZuS = Biao("select * from shuju where Q11=? order by Q0", Config(0)).Rows.Cast(Of DataRow).GroupBy(Function(r) r("Q2").ToString).OrderBy(Function(g) If(JiangXiang.Contains(g.Key), JiangXiang.IndexOf(g.Key), JiangXiang.Count)).ToList
+        Dim JiangXiang As List(Of String) = Form3.BiaoGe("select Q1 from jiangxiang order by Q8 asc, Q0 desc").Rows.Cast(Of DataRow).Select(Function(r) r("Q1").ToString).ToList
+        Dim ZuS = Form3.BiaoGe("select * from shuju where Q11=? order by Q0", Config(0)).Rows.Cast(Of DataRow).GroupBy(Function(r) r("Q2").ToString).OrderBy(Function(g) If(JiangXiang.Contains(g.Key), JiangXiang.IndexOf(g.Key), JiangXiang.Count)).ToList
         ' Q143 checked (NULL or not "1"): a column for each prize; otherwise one list.
         If rs("Q143").ToString <> "1" Then
             For i As Integer = 0 To ZuS.Count - 1
@@ -133,27 +133,5 @@ Public Class Form8
     Private Sub Form8_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         SoundPlayer.Stop()
     End Sub
-
-    ''' <summary>The rows of a query; values fill its ? parameters in order.</summary>
-    Function Biao(ByVal sql As String, ByVal ParamArray values() As Object) As DataTable
-        Dim cnn1 As New OleDbConnection()
-        Dim dt1 As New DataTable
-        cnn1.ConnectionString = DB_CnStr()
-        cnn1.Open()
-        Dim strSQL2 As New OleDbCommand(sql, cnn1)
-        For Each v In values
-            strSQL2.Parameters.AddWithValue("?", v)
-        Next
-        Dim da1 As New OleDbDataAdapter(strSQL2)
-        da1.Fill(dt1)
-        cnn1.Close()
-        cnn1 = Nothing
-        Return dt1
-    End Function
-
-    Public Function DB_CnStr() As String
-        '连接 Access 的连接字符串
-        DB_CnStr = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "./db.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
-    End Function
 
 End Class
