@@ -384,25 +384,35 @@ Public Class Form1
 
     Private Sub LinkLabel2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
 
-        System.Diagnostics.Process.Start("http://www.lottery-vendor.example/about.htm")
+        DaKai("http://www.lottery-vendor.example/about.htm")
 
     End Sub
 
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
 
-        System.Diagnostics.Process.Start("http://shop.lottery-vendor.example/")
+        DaKai("http://shop.lottery-vendor.example/")
 
     End Sub
 
     Private Sub LinkLabel3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel3.LinkClicked
 
-        System.Diagnostics.Process.Start("http://shop.lottery-vendor.example/")
+        DaKai("http://shop.lottery-vendor.example/")
 
     End Sub
 
     Private Sub LinkLabel4_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel4.LinkClicked
 
-        System.Diagnostics.Process.Start("http://www.lottery-vendor.example/")
+        DaKai("http://www.lottery-vendor.example/")
+
+    End Sub
+
+    Private Sub DaKai(ByVal url As String)
+
+        Try
+            System.Diagnostics.Process.Start(url)
+        Catch ex As System.ComponentModel.Win32Exception
+            System.Diagnostics.Process.Start("xdg-open", url)
+        End Try
 
     End Sub
 
