@@ -121,7 +121,7 @@ Public Class Form3
             Case Keys.F2
                 If Not GunDongZhong Then XiaYiJiang()
             Case Keys.F4
-                '临时补奖: the next start and stop draw one more than Q18
+                '临时补奖: the current prize draws one more than Q18
                 BuJiang = True
             Case Keys.F5
                 If Not GunDongZhong Then JianCaoWei(0)
@@ -237,12 +237,12 @@ Public Class Form3
             ZhiXing("insert into shuju ([q2],[q3],[q4],[q5],[q6],[q7],[q10],[q11]) values (?,?,?,?,?,?,?,?)", JX("Q1").ToString, shi, MingZi(k), If(TuPianChou, MingDan(k), ""), XingShi, CStr(lun), JX("Q25").ToString, QiShu)
         Next
         YiChou += n
-        BuJiang = False
+        If YiChou > Shu(JX("Q18"), 0) Then BuJiang = False
         ZhiXing("update qnbase set [q92]=? where [q0]=1", CStr(YiChou))
         PlayFile(Q("Q8").ToString)
         ZhuangTai()
         ' The last prize full ends the draw: q93 shows the result page, after a message when q94 asks.
-        If YiChou >= Shu(JX("Q18"), 0) AndAlso JXIndex = JXB.Rows.Count - 1 AndAlso Q("Q93").ToString = "0" Then
+        If YiChou >= Shu(JX("Q18"), 0) + If(BuJiang, 1, 0) AndAlso JXIndex = JXB.Rows.Count - 1 AndAlso Q("Q93").ToString = "0" Then
             If Q("Q94").ToString = "0" Then MsgBox("[" & QiShu & "]抽奖活动已结束。")
             JieGuoYe()
         End If

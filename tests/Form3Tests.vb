@@ -76,21 +76,30 @@ Public Class Form3Tests
     <Fact>
     Public Sub AllowsRepeatWinnersAnExtraWinnerAndEndsAfterTheLastPrize()
         Ui.Run(Sub()
-                   List(1)
+                   List(3)
                    Ui.Query("update qnbase set Q16='允许重复中奖'")
+                   Ui.Query("update jiangxiang set Q18='2', Q19='2'")
+                   Ui.Query("insert into jiangxiang (Q1, Q8, Q18, Q19) values ('二等奖', 1, '1', '1')")
                    Dim draw As Form3 = My.Forms.Form3
                    draw.Show()
                    Ui.Pump()
+                   ' F4 before the prize is full, then after it.
+                   For Each key As Keys In {Keys.F4, Keys.Enter, Keys.Enter, Keys.Enter, Keys.Enter}
+                       Press(draw, key)
+                   Next
+                   Assert.Equal("3", Ui.Query("select Q92 from qnbase"))
+                   Press(draw, Keys.Enter)
+                   Assert.Equal("1|0", Ui.Query("select Q91||'|'||Q92 from qnbase"))
                    For Each key As Keys In {Keys.Enter, Keys.Enter, Keys.F4, Keys.Enter, Keys.Enter}
                        Press(draw, key)
                    Next
-                   Assert.Equal("1001,1001", Ui.Query("select group_concat(Q4) from shuju"))
                    Assert.Equal("2", Ui.Query("select Q92 from qnbase"))
                    Press(draw, Keys.Enter)
                    Assert.Equal("-2", Ui.Query("select Q91 from qnbase"))
                    Press(draw, Keys.Enter)
                    Assert.Contains(Ui.Messages, Function(m) m.Contains("抽奖活动已结束"))
-                   Assert.Equal(2L, Ui.Query("select count(*) from shuju"))
+                   ' Five winners from a list of three: repeats allowed.
+                   Assert.Equal("新奖项1,新奖项1,新奖项2,二等奖1,二等奖2", Ui.Query("select group_concat(Q2||Q7) from (select * from shuju order by Q0)"))
                End Sub)
     End Sub
 
