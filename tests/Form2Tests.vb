@@ -18,4 +18,61 @@ Public Class Form2Tests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub AddsMovesAndRemovesPrizesButKeepsTheLast()
+        Ui.Run(Sub()
+                   Dim settings As Form2 = My.Forms.Form2
+                   settings.Show()
+                   Ui.Pump()
+                   settings.btnMove.PerformClick()
+                   Ui.Pump(300)
+                   Assert.Contains(Ui.Messages, Function(m) m.Contains("请注意：必须保留至少一个奖项！"))
+                   settings.btnAdd.PerformClick()
+                   Assert.Equal("0,1", Ui.Query("select group_concat(Q8) from (select Q8 from jiangxiang order by Q0)"))
+                   settings.btnUp.PerformClick()
+                   Assert.Equal("1,0", Ui.Query("select group_concat(Q8) from (select Q8 from jiangxiang order by Q0)"))
+                   settings.btnDown.PerformClick()
+                   Assert.Equal("0,1", Ui.Query("select group_concat(Q8) from (select Q8 from jiangxiang order by Q0)"))
+                   settings.btnMove.PerformClick()
+                   Assert.Equal("1", Ui.Query("select group_concat(Q0) from jiangxiang").ToString)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CopiesAChosenPictureAndSoundBesideTheProgram()
+        Ui.Run(Sub()
+                   Dim picture As String = Path.Combine(Path.GetTempPath(), "bg.png")
+                   Dim sound As String = Path.Combine(Path.GetTempPath(), "ding.wav")
+                   Using b As New Bitmap(8, 8)
+                       b.Save(picture)
+                   End Using
+                   File.WriteAllText(sound, "")
+                   Dim settings As Form2 = My.Forms.Form2
+                   settings.Show()
+                   Ui.Pump()
+                   Ui.FileName = picture
+                   settings.Button1.PerformClick()
+                   Ui.FileName = sound
+                   settings.B4.PerformClick()
+                   Assert.Equal("images/bg.png|Music/ding.wav", Ui.Query("select Q1||'|'||Q17 from qnbase"))
+                   Assert.True(File.Exists(Path.Combine(Ui.Folder(), "images", "bg.png")))
+                   Assert.True(File.Exists(Path.Combine(Ui.Folder(), "Music", "ding.wav")))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ChoosingTheDrawFormSetsTheListAndRestartsTheDraw()
+        Ui.Run(Sub()
+                   Ui.Query("update qnbase set Q91='0', Q92='2'")
+                   Dim settings As Form2 = My.Forms.Form2
+                   settings.Show()
+                   Ui.Pump()
+                   settings.T119b.PerformClick()
+                   Assert.Equal("1|/shuju/tu/|-1|0", Ui.Query("select Q119||'|'||Q3||'|'||Q91||'|'||Q92 from qnbase"))
+                   Ui.Query("update qnbase set Q91='0', Q92='2'")
+                   settings.T119a.PerformClick()
+                   Assert.Equal("0|shuju/hao.txt|-1|0", Ui.Query("select Q119||'|'||Q3||'|'||Q91||'|'||Q92 from qnbase"))
+               End Sub)
+    End Sub
+
 End Class

@@ -1,6 +1,6 @@
 Public Class Form3Tests
 
-    Private Shared Sub Press(ByVal draw As Form, ByVal key As Keys)
+    Friend Shared Sub Press(ByVal draw As Form, ByVal key As Keys)
         GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(draw, {New KeyEventArgs(key)})
         Ui.Pump()
     End Sub

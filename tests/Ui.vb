@@ -11,6 +11,8 @@ Public Module Ui
     Public ReadOnly Messages As New List(Of String)
     ''' <summary>The button that the next message boxes are answered with (its text).</summary>
     Public Answer As String = "OK"
+    ''' <summary>The path that the next file dialogs are answered with, then Open.</summary>
+    Public FileName As String
 
     Public Sub Run(ByVal body As Action)
         Dim failure As Exception = Nothing
@@ -32,6 +34,7 @@ Public Module Ui
         t.SetApartmentState(ApartmentState.STA)
         Messages.Clear()
         Answer = "OK"
+        FileName = Nothing
         ResetDatabase()
         Environment.CurrentDirectory = Folder()
         t.Start()
@@ -84,6 +87,10 @@ Public Module Ui
                 Messages.Add(String.Join(vbLf, f.GetType().GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) CStr(x.GetValue(f)))))
                 Dim button As Button = AllControls(f).OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = Answer)
                 If button IsNot Nothing Then button.PerformClick() Else f.Close()
+            ElseIf f.GetType().Name = "DialogForm" AndAlso FileName IsNot Nothing Then
+                ' Mono's file dialog: its editable box takes the file name.
+                AllControls(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
+                AllControls(f).OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
             End If
         Next
     End Sub
