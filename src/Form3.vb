@@ -457,7 +457,7 @@ Public Class Form3
         End Try
     End Sub
 
-    ''' <summary>The rows of a query; values fill its ? parameters in order. The result page reads through it too.</summary>
+    ''' <summary>The rows of a query; values fill its ? parameters in order. The result page, the login and the draw list read through it too.</summary>
     Shared Function BiaoGe(ByVal sql As String, ByVal ParamArray zhi() As Object) As DataTable
         Dim cn As New OleDbConnection(DB_CnStr())
         cn.Open()
@@ -472,7 +472,7 @@ Public Class Form3
         Return t
     End Function
 
-    Sub ZhiXing(ByVal sql As String, ByVal ParamArray zhi() As Object)
+    Shared Sub ZhiXing(ByVal sql As String, ByVal ParamArray zhi() As Object)
         Dim cn As New OleDbConnection(DB_CnStr())
         cn.Open()
         Dim cmd As New OleDbCommand(sql, cn)

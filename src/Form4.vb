@@ -1,22 +1,9 @@
-Imports System.Data.OleDb
 Public Class Form4
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
-        Dim MiMa As String = ""
-        Dim cmd As OleDbCommand
-        Dim cn As OleDbConnection = New OleDbConnection
-        cn.ConnectionString = DB_CnStr()
-        cn.Open()
         ' The password is q154 of the settings row; Form7 writes it.
-        cmd = New OleDbCommand("select * from qnbase where Q0=1", cn)
-        Dim dbReader As OleDbDataReader = cmd.ExecuteReader
-        If dbReader.Read Then
-            MiMa = dbReader("Q154")
-        End If
-        dbReader.Close()
-        cn.Close()
-        cn = Nothing
+        Dim MiMa As String = Form3.BiaoGe("select Q154 from qnbase where Q0=1").Rows(0)("Q154")
 
         If TextBox1.Text = "" Then
             MsgBox("请输入密码。")
@@ -41,10 +28,5 @@ Public Class Form4
         Me.Close()
 
     End Sub
-
-    Public Function DB_CnStr() As String
-        '连接 Access 的连接字符串
-        DB_CnStr = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "./db.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
-    End Function
 
 End Class

@@ -1,4 +1,3 @@
-Imports System.Data.OleDb
 Imports System.IO
 Public Class Form6
 
@@ -9,20 +8,12 @@ Public Class Form6
     Dim LuJing As String
 
     Private Sub Form6_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim cnn1 As New OleDbConnection()
-        cnn1.ConnectionString = DB_CnStr()
-        cnn1.Open()
-        Dim strSQL2 As New OleDbCommand("select Q3,Q119 from qnbase where Q0=1", cnn1)
-        Dim rs As OleDbDataReader = strSQL2.ExecuteReader()
-        rs.Read()
+        Dim rs As DataRow = Form3.BiaoGe("select Q3,Q119 from qnbase where Q0=1").Rows(0)
         Label1.Text = "抽奖名单：" & rs("Q3")
         ' "/shuju/tu/" starts with a slash but, like "shuju/hao.txt", lies under the program folder.
         LuJing = Application.StartupPath & "/" & rs("Q3")
         ' As in Form2, q119 "1" is a picture draw and NULL or any other value a text draw.
         Dim TuPian As Boolean = Not IsDBNull(rs("Q119")) AndAlso rs("Q119") = "1"
-        rs.Close()
-        cnn1.Close()
-        cnn1 = Nothing
 
         TextBox1.Visible = Not TuPian
         B1.Visible = Not TuPian
@@ -51,11 +42,6 @@ Public Class Form6
             End Select
         Next
     End Sub
-
-    Public Function DB_CnStr() As String
-        '连接 Access 的连接字符串
-        DB_CnStr = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "./db.mdb;Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
-    End Function
 
     Private Sub B1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B1.Click
         ' One entry a line; the file and its folder are made when missing.
