@@ -73,9 +73,9 @@ Partial Public Class Form2
         ' dialog from them.
         TJ13.Font = FontDialog1.Font
         TJ13.ForeColor = FontDialog1.Color
-        ' The colour goes first, as the text inside "Color [...]"; a named colour such as Red is
-        ' stored as "Red".
-        zt = Replace(Replace(FontDialog1.Color.ToString, "Color [", ""), "]", "")
+        ' The colour goes first, in HTML form: a named colour such as Red is stored as "Red", any
+        ' other as "#0A141E", so it adds no commas.
+        zt = ColorTranslator.ToHtml(FontDialog1.Color)
         ' Font.ToString gives "[Font: Name=Arial, Size=9, Units=3, GdiCharSet=1,
         ' GdiVerticalFont=False]". The brackets are cut off, and each comma part keeps only the
         ' text after "=", with True and False turned into 1 and 0.
@@ -133,11 +133,11 @@ Partial Public Class Form2
         If IsDBNull(sr) = True Then
             sr = ""
         Else
-            If IsNumeric(sr) = False Then
+            If ShiZhengShu(sr) = False Then
                 sr = ""
             Else
                 ' CInt rounds halves to even, so "3.7" becomes "4" and "2.5" becomes "2". A value
-                ' outside the Int32 range makes CInt throw.
+                ' outside the Int32 range was cleared above.
                 sr = CInt(sr)
             End If
         End If
@@ -167,7 +167,7 @@ Partial Public Class Form2
         If IsDBNull(sr) = True Then
             sr = ""
         Else
-            If IsNumeric(sr) = False Then
+            If ShiZhengShu(sr) = False Then
                 sr = ""
             Else
                 sr = CInt(sr)
@@ -194,7 +194,7 @@ Partial Public Class Form2
         If IsDBNull(sr) = True Then
             sr = ""
         Else
-            If IsNumeric(sr) = False Then
+            If ShiZhengShu(sr) = False Then
                 sr = ""
             Else
                 sr = CInt(sr)
@@ -221,7 +221,7 @@ Partial Public Class Form2
         If IsDBNull(sr) = True Then
             sr = ""
         Else
-            If IsNumeric(sr) = False Then
+            If ShiZhengShu(sr) = False Then
                 sr = ""
             Else
                 sr = CInt(sr)
@@ -335,7 +335,7 @@ Partial Public Class Form2
         cn.Open()
         TJ21.Font = FontDialog1.Font
         TJ21.ForeColor = FontDialog1.Color
-        zt = Replace(Replace(FontDialog1.Color.ToString, "Color [", ""), "]", "")
+        zt = ColorTranslator.ToHtml(FontDialog1.Color)
         arr = Split(Mid(FontDialog1.Font.ToString, 2, Len(FontDialog1.Font.ToString) - 2), ",", , vbBinaryCompare)
         For ii = LBound(arr) To UBound(arr)
             str = Split(arr(ii), "=")
@@ -387,7 +387,7 @@ Partial Public Class Form2
         If IsDBNull(sr) = True Then
             sr = ""
         Else
-            If IsNumeric(sr) = False Then
+            If ShiZhengShu(sr) = False Then
                 sr = ""
             Else
                 sr = CInt(sr)
@@ -415,7 +415,7 @@ Partial Public Class Form2
         If IsDBNull(sr) = True Then
             sr = ""
         Else
-            If IsNumeric(sr) = False Then
+            If ShiZhengShu(sr) = False Then
                 sr = ""
             Else
                 sr = CInt(sr)
@@ -497,7 +497,7 @@ Partial Public Class Form2
         cn.Open()
         TJ26.Font = FontDialog1.Font
         TJ26.ForeColor = FontDialog1.Color
-        zt = Replace(Replace(FontDialog1.Color.ToString, "Color [", ""), "]", "")
+        zt = ColorTranslator.ToHtml(FontDialog1.Color)
         arr = Split(Mid(FontDialog1.Font.ToString, 2, Len(FontDialog1.Font.ToString) - 2), ",", , vbBinaryCompare)
         For ii = LBound(arr) To UBound(arr)
             str = Split(arr(ii), "=")
@@ -546,7 +546,7 @@ Partial Public Class Form2
         If IsDBNull(sr) = True Then
             sr = ""
         Else
-            If IsNumeric(sr) = False Then
+            If ShiZhengShu(sr) = False Then
                 sr = ""
             Else
                 sr = CInt(sr)
@@ -581,7 +581,7 @@ Partial Public Class Form2
             ElseIf sr = "r" Then
                 sr = "r"
             Else
-                If IsNumeric(sr) = False Then
+                If ShiZhengShu(sr) = False Then
                     sr = "r"
                 Else
                     sr = CInt(sr)
@@ -660,8 +660,10 @@ Partial Public Class Form2
                     tmp = Application.StartupPath & "/images/"
                     ' Any other picture is resized by GetMinPic1 and saved in the images folder
                     ' under its own file name, replacing a file of that name already there.
-                    Dim img As Image = GetMinPic1(System.Drawing.Image.FromFile(OpenFileDialog1.FileName))
+                    Dim src As Image = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
+                    Dim img As Image = GetMinPic1(src)
                     img.Save(tmp & System.IO.Path.GetFileName(OpenFileDialog1.FileName))
+                    img.Dispose() : src.Dispose()
                     img = Nothing
                     ' Setting TJ37.Text raises TJ37_TextChanged, which writes this path to [q37].
                     TJ37.Text = "images/" & System.IO.Path.GetFileName(OpenFileDialog1.FileName)
@@ -691,7 +693,7 @@ Partial Public Class Form2
         If IsDBNull(sr) = True Then
             sr = ""
         Else
-            If IsNumeric(sr) = False Then
+            If ShiZhengShu(sr) = False Then
                 sr = ""
             Else
                 sr = CInt(sr)

@@ -30,12 +30,11 @@ Partial Public Class Form2
         sess = TJ39.Text
         If IsDBNull(sess) Then
             sess = ""
-        ElseIf Not IsNumeric(sess) Then
+        ElseIf Not ShiZhengShu(sess) Then
             sess = ""
         Else
             ' CInt rounds halves to even: "2.5" gives 2, "3.5" gives 4, "1.6" gives 2. Numeric
-            ' text beyond the Integer range makes CInt throw OverflowException before the UPDATE
-            ' runs.
+            ' text beyond the Integer range was cleared above.
             sess = CInt(sess)
         End If
         ' Writing back raises TextChanged again when the text differs. The nested call sees the
@@ -64,7 +63,7 @@ Partial Public Class Form2
         sess = TJ40.Text
         If IsDBNull(sess) Then
             sess = ""
-        ElseIf Not IsNumeric(sess) Then
+        ElseIf Not ShiZhengShu(sess) Then
             sess = ""
         Else
             sess = CInt(sess)
@@ -97,7 +96,7 @@ Partial Public Class Form2
             sess = ""
         ElseIf sess = "r" Then
             sess = "r"
-        ElseIf Not IsNumeric(sess) Then
+        ElseIf Not ShiZhengShu(sess) Then
             sess = "r"
         Else
             sess = CInt(sess)
@@ -190,7 +189,7 @@ Partial Public Class Form2
         sess = T42.Text
         If IsDBNull(sess) Then
             sess = ""
-        ElseIf Not IsNumeric(sess) Then
+        ElseIf Not ShiZhengShu(sess) Then
             sess = ""
         Else
             sess = CInt(sess)
@@ -218,7 +217,7 @@ Partial Public Class Form2
         sess = T43.Text
         If IsDBNull(sess) Then
             sess = ""
-        ElseIf Not IsNumeric(sess) Then
+        ElseIf Not ShiZhengShu(sess) Then
             sess = ""
         Else
             sess = CInt(sess)
@@ -312,9 +311,8 @@ Partial Public Class Form2
 
         Dim i
         Dim sess As String
-        ' A named colour loses its wrapper, so "Color [Red]" becomes "Red". An unnamed colour
-        ' keeps its "A=.., R=.., G=.., B=.." text, and that text has commas of its own.
-        sess = Replace(Replace(FontDialog1.Color.ToString, "Color [", ""), "]", "")
+        ' A named colour is stored by name, "Red", and an unnamed one as "#0A141E", without commas.
+        sess = ColorTranslator.ToHtml(FontDialog1.Color)
 
         Dim VV, V As Object()
         ' Font.ToString gives "[Font: Name=Arial, Size=12, Units=3, GdiCharSet=1,
@@ -369,7 +367,7 @@ Partial Public Class Form2
         sess = T23.Text
         If IsDBNull(sess) Then
             sess = ""
-        ElseIf Not IsNumeric(sess) Then
+        ElseIf Not ShiZhengShu(sess) Then
             sess = ""
         Else
             sess = CInt(sess)
@@ -396,7 +394,7 @@ Partial Public Class Form2
         sess = T24.Text
         If IsDBNull(sess) Then
             sess = ""
-        ElseIf Not IsNumeric(sess) Then
+        ElseIf Not ShiZhengShu(sess) Then
             sess = ""
         Else
             sess = CInt(sess)
@@ -448,7 +446,7 @@ Partial Public Class Form2
 
         Dim i
         Dim sess As String
-        sess = Replace(Replace(FontDialog1.Color.ToString, "Color [", ""), "]", "")
+        sess = ColorTranslator.ToHtml(FontDialog1.Color)
 
         Dim VV, V As Object()
         ' Same layout as q21: colour, the five Font.ToString values, then the bold, italic,
@@ -501,7 +499,7 @@ Partial Public Class Form2
         sess = T28.Text
         If IsDBNull(sess) Then
             sess = ""
-        ElseIf Not IsNumeric(sess) Then
+        ElseIf Not ShiZhengShu(sess) Then
             sess = ""
         Else
             sess = CInt(sess)
@@ -528,7 +526,7 @@ Partial Public Class Form2
         sess = T29.Text
         If IsDBNull(sess) Then
             sess = ""
-        ElseIf Not IsNumeric(sess) Then
+        ElseIf Not ShiZhengShu(sess) Then
             sess = ""
         Else
             sess = CInt(sess)
@@ -615,6 +613,14 @@ Partial Public Class Form2
 
     End Function
 
+    ''' <summary>
+    ''' IsNumeric for the whole-number boxes, less the text that CInt cannot fit in an Integer,
+    ''' such as "99999999999", which the boxes then clear like any other text.
+    ''' </summary>
+    Private Function ShiZhengShu(ByVal Str As String) As Boolean
+        Return IsNumeric(Str) AndAlso Math.Abs(Math.Round(CDbl(Str))) <= Integer.MaxValue
+    End Function
+
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
@@ -637,7 +643,10 @@ Partial Public Class Form2
                 ' Pictures from elsewhere are shrunk to at most 2560 pixels on the longer side.
                 ' They are saved into the images folder under the same file name, replacing a file
                 ' of that name there.
-                GetMinPic(Image.FromFile(OpenFileDialog1.FileName)).Save(SFolder & System.IO.Path.GetFileName(OpenFileDialog1.FileName))
+                Dim src As Image = Image.FromFile(OpenFileDialog1.FileName)
+                Dim img As Image = GetMinPic(src)
+                img.Save(SFolder & System.IO.Path.GetFileName(OpenFileDialog1.FileName))
+                img.Dispose() : src.Dispose()
 
                 ' Setting TextBox1.Text raises TextBox1_TextChanged, which is what stores the path
                 ' in q1.
@@ -779,7 +788,7 @@ Partial Public Class Form2
         If str <> "" Then
             ' Any file anywhere under the program folder is kept in place and stored relative to
             ' it. "C:\App\Music\x.wav" becomes "Music\x.wav".
-            If Strings.Left(str, Len(Caption)) = Caption Then
+            If Strings.Left(str, Len(Caption) + 1) = Caption & Path.DirectorySeparatorChar Then
                 str = Strings.Right(Replace(str, Caption, ""), Len(Replace(str, Caption, "")) - 1)
             Else
                 ' Files from elsewhere are copied into the Music folder. A file of the same name
@@ -797,15 +806,16 @@ Partial Public Class Form2
 
 
     ''' <summary>
-    ''' Plays a wav file. An empty path stops whatever is playing. A file that fails to load stops
-    ''' playback and is ignored without a message.
+    ''' Plays a wav file; a relative path is taken from the program folder, whatever folder the
+    ''' file dialog left current. An empty path stops whatever is playing. A file that fails to
+    ''' load stops playback and is ignored without a message.
     ''' </summary>
     Sub PlayFile(ByVal WavPath As String)
         If WavPath = "" Then
             SoundPlayer.Stop()
             Exit Sub
         End If
-        SoundPlayer.SoundLocation = WavPath '设置播放位置
+        SoundPlayer.SoundLocation = Path.Combine(Application.StartupPath, WavPath) '设置播放位置
         Try
             ' Load throws here for a missing or unreadable file, so the failure is caught before
             ' Play runs.

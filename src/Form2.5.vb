@@ -20,7 +20,7 @@ Partial Public Class Form2
             ' Files under the program folder are kept where they are and stored relative. With Sp
             ' "C:\App" and Ss "C:\App\Music\a.wav", removing Sp leaves "\Music\a.wav", and
             ' dropping the first character gives "Music\a.wav".
-            If Strings.Left(Ss, Len(Sp)) = Sp Then
+            If Strings.Left(Ss, Len(Sp) + 1) = Sp & Path.DirectorySeparatorChar Then
                 Ss = Strings.Right(Replace(Ss, Sp, ""), Len(Replace(Ss, Sp, "")) - 1)
             Else
                 '复制文件
@@ -101,6 +101,7 @@ Partial Public Class Form2
                     ' original file name, replacing any file of that name.
                     Dim sImg As Image = GetMinPic1(ylImg)
                     sImg.Save(LujingPic & Path.GetFileName(OpenFileDialog1.FileName))
+                    sImg.Dispose() : ylImg.Dispose()
                     sImg = Nothing
                     ' Assigning T58.Text raises T58_TextChanged, which writes "images/<name>" to
                     ' q58.
@@ -144,6 +145,7 @@ Partial Public Class Form2
                     Dim ylImg As Image = Image.FromFile(OpenFileDialog1.FileName)
                     Dim sImg As Image = GetMinPic1(ylImg)
                     sImg.Save(LujingPic & Path.GetFileName(OpenFileDialog1.FileName))
+                    sImg.Dispose() : ylImg.Dispose()
                     sImg = Nothing
                     ' Assigning T14.Text raises T14_TextChanged, which writes the path to q14.
                     T14.Text = "images/" & Path.GetFileName(OpenFileDialog1.FileName)
@@ -168,14 +170,13 @@ Partial Public Class Form2
         If IsDBNull(txt1) Then
             txt1 = ""
         Else
-            ' Anything IsNumeric rejects, including an empty box, is cleared and stored as an
+            ' Anything ShiZhengShu rejects, including an empty box, is cleared and stored as an
             ' empty string.
-            If Not IsNumeric((txt1)) Then
+            If Not ShiZhengShu((txt1)) Then
                 txt1 = ""
             Else
                 ' CInt rounds to the nearest whole number, halves to even: "2.5" becomes "2",
-                ' "3.5" becomes "4", "007" becomes "7". Text outside the Int32 range makes CInt
-                ' throw.
+                ' "3.5" becomes "4", "007" becomes "7".
                 txt1 = CStr(CInt(txt1))
             End If
         End If
@@ -202,7 +203,7 @@ Partial Public Class Form2
         If IsDBNull(txt1) Then
             txt1 = ""
         Else
-            If Not IsNumeric((txt1)) Then
+            If Not ShiZhengShu((txt1)) Then
                 txt1 = ""
             Else
                 txt1 = CStr(CInt(txt1))
@@ -228,7 +229,7 @@ Partial Public Class Form2
         If IsDBNull(txt1) Then
             txt1 = ""
         Else
-            If Not IsNumeric((txt1)) Then
+            If Not ShiZhengShu((txt1)) Then
                 txt1 = ""
             Else
                 txt1 = CStr(CInt(txt1))
@@ -254,7 +255,7 @@ Partial Public Class Form2
         If IsDBNull(txt1) Then
             txt1 = ""
         Else
-            If Not IsNumeric((txt1)) Then
+            If Not ShiZhengShu((txt1)) Then
                 txt1 = ""
             Else
                 txt1 = CStr(CInt(txt1))
@@ -297,7 +298,7 @@ Partial Public Class Form2
         Dim Sp As String = Application.StartupPath()
         Dim Ss As String = OpenFileDialog1.FileName
         If Not Ss = "" Then
-            If Strings.Left(Ss, Len(Sp)) = Sp Then
+            If Strings.Left(Ss, Len(Sp) + 1) = Sp & Path.DirectorySeparatorChar Then
                 Ss = Strings.Right(Replace(Ss, Sp, ""), Len(Replace(Ss, Sp, "")) - 1)
             Else
                 '复制文件
@@ -356,10 +357,9 @@ Partial Public Class Form2
         Dim i As Object
         Dim MyCommand As Data.OleDb.OleDbCommand
         Dim strSQL As String
-        ' Tstr starts with Color.ToString minus "Color [" and "]". A named colour gives e.g.
-        ' "Red". An unnamed one gives "A=255, R=10, G=20, B=30", which brings its own commas and
-        ' shifts every later field.
-        Tstr = Replace(Replace(FontDialog1.Color.ToString, "Color [", ""), "]", "")
+        ' Tstr starts with the colour in HTML form: a named colour gives e.g. "Red", an unnamed one
+        ' "#0A141E", so the fields after it keep their places.
+        Tstr = ColorTranslator.ToHtml(FontDialog1.Color)
         ' Font.ToString has the form "[Font: Name=Arial, Size=9, Units=3, GdiCharSet=134,
         ' GdiVerticalFont=False]". Mid drops the outer brackets, and Split yields one "key=value"
         ' piece per property.
@@ -412,7 +412,7 @@ Partial Public Class Form2
         If IsDBNull(txt1) Then
             txt1 = ""
         Else
-            If Not IsNumeric((txt1)) Then
+            If Not ShiZhengShu((txt1)) Then
                 txt1 = ""
             Else
                 txt1 = CStr(CInt(txt1))
@@ -438,7 +438,7 @@ Partial Public Class Form2
         If IsDBNull(txt1) Then
             txt1 = ""
         Else
-            If Not IsNumeric((txt1)) Then
+            If Not ShiZhengShu((txt1)) Then
                 txt1 = ""
             Else
                 txt1 = CStr(CInt(txt1))
@@ -464,7 +464,7 @@ Partial Public Class Form2
         If IsDBNull(txt1) Then
             txt1 = ""
         Else
-            If Not IsNumeric((txt1)) Then
+            If Not ShiZhengShu((txt1)) Then
                 txt1 = ""
             Else
                 txt1 = CStr(CInt(txt1))
@@ -490,7 +490,7 @@ Partial Public Class Form2
         If IsDBNull(txt1) Then
             txt1 = ""
         Else
-            If Not IsNumeric((txt1)) Then
+            If Not ShiZhengShu((txt1)) Then
                 txt1 = ""
             Else
                 txt1 = CStr(CInt(txt1))
@@ -585,7 +585,7 @@ Partial Public Class Form2
         Dim i As Object
         Dim MyCommand As Data.OleDb.OleDbCommand
         Dim strSQL As String
-        Tstr = Replace(Replace(FontDialog1.Color.ToString, "Color [", ""), "]", "")
+        Tstr = ColorTranslator.ToHtml(FontDialog1.Color)
         Ta = Split(Mid(FontDialog1.Font.ToString, 2, Len(FontDialog1.Font.ToString) - 2), ",")
         For i = LBound(Ta) To UBound(Ta)
             Tb = Split(CStr(Ta(CInt(i))), "=")
@@ -630,7 +630,7 @@ Partial Public Class Form2
         If IsDBNull(txt1) Then
             txt1 = ""
         Else
-            If Not IsNumeric((txt1)) Then
+            If Not ShiZhengShu((txt1)) Then
                 txt1 = ""
             Else
                 txt1 = CStr(CInt(txt1))
@@ -656,7 +656,7 @@ Partial Public Class Form2
         If IsDBNull(txt1) Then
             txt1 = ""
         Else
-            If Not IsNumeric((txt1)) Then
+            If Not ShiZhengShu((txt1)) Then
                 txt1 = ""
             Else
                 txt1 = CStr(CInt(txt1))
@@ -713,7 +713,7 @@ Partial Public Class Form2
         If IsDBNull(txt1) Then
             txt1 = ""
         Else
-            If Not IsNumeric((txt1)) Then
+            If Not ShiZhengShu((txt1)) Then
                 txt1 = ""
             Else
                 txt1 = CStr(CInt(txt1))
@@ -740,7 +740,7 @@ Partial Public Class Form2
         If IsDBNull(txt1) Then
             txt1 = ""
         Else
-            If Not IsNumeric((txt1)) Then
+            If Not ShiZhengShu((txt1)) Then
                 txt1 = ""
             Else
                 txt1 = CStr(CInt(txt1))

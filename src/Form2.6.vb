@@ -26,8 +26,10 @@ Partial Public Class Form2
                     Dim ImgTemp As System.Drawing.Image
                     ' What gets saved is the image returned by GetMinPic, not the picked file,
                     ' under the picked file's name in the images folder.
-                    ImgTemp = GetMinPic(System.Drawing.Image.FromFile(OpenFileDialog1.FileName))
+                    Dim src As Image = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
+                    ImgTemp = GetMinPic(src)
                     ImgTemp.Save(BackupIt & System.IO.Path.GetFileName(OpenFileDialog1.FileName))
+                    ImgTemp.Dispose() : src.Dispose()
                     ImgTemp = Nothing
                     ' Copied images are stored with a forward slash, unlike the backslash kept for
                     ' files already under images.
@@ -94,10 +96,9 @@ Partial Public Class Form2
         T32.Font = FontDialog1.Font
         T32.ForeColor = FontDialog1.Color
         Dim i As Object, a() As Object
-        ' Color.ToString gives "Color [Red]" for a named colour, so f starts as "Red". A colour
-        ' without a name gives "Color [A=255, R=10, G=20, B=30]", which adds three commas ahead of
-        ' the font fields, so the field count is not fixed.
-        Dim f As String = Replace(Replace(FontDialog1.Color.ToString, "Color [", ""), "]", "")
+        ' f starts with the colour in HTML form, "Red" for a named colour and "#0A141E" for one
+        ' without a name, so the field count is fixed.
+        Dim f As String = ColorTranslator.ToHtml(FontDialog1.Color)
         ' Font.ToString has the form "[Font: Name=Arial, Size=9, Units=3, GdiCharSet=1,
         ' GdiVerticalFont=False]". Mid drops the brackets, and each comma part keeps only what
         ' follows "=", so the loop adds "Arial,9,3,1,0".
@@ -148,7 +149,7 @@ Partial Public Class Form2
         Dim a As String = T33.Text
         If IsDBNull(a) = True Then
             a = ""
-        ElseIf IsNumeric(a) = False Then
+        ElseIf ShiZhengShu(a) = False Then
             a = ""
         Else
             a = CInt(a)
@@ -178,7 +179,7 @@ Partial Public Class Form2
         Dim a As String = T27.Text
         If IsDBNull(a) = True Then
             a = ""
-        ElseIf IsNumeric(a) = False Then
+        ElseIf ShiZhengShu(a) = False Then
             a = ""
         Else
             a = CInt(a)
@@ -224,7 +225,7 @@ Partial Public Class Form2
         T51.Font = FontDialog1.Font
         T51.ForeColor = FontDialog1.Color
         Dim i As Object, a() As Object
-        Dim f As String = Replace(Replace(FontDialog1.Color.ToString, "Color [", ""), "]", "")
+        Dim f As String = ColorTranslator.ToHtml(FontDialog1.Color)
         a = Split(Mid(FontDialog1.Font.ToString, 2, Len(FontDialog1.Font.ToString) - 2), ",")
         For i = LBound(a) To UBound(a)
             Dim k() As Object = Split(a(i), "=")
@@ -270,7 +271,7 @@ Partial Public Class Form2
         Dim a As String = T70.Text
         If IsDBNull(a) = True Then
             a = ""
-        ElseIf IsNumeric(a) = False Then
+        ElseIf ShiZhengShu(a) = False Then
             a = ""
         Else
             a = CInt(a)
@@ -295,7 +296,7 @@ Partial Public Class Form2
         Dim a As String = T71.Text
         If IsDBNull(a) = True Then
             a = ""
-        ElseIf IsNumeric(a) = False Then
+        ElseIf ShiZhengShu(a) = False Then
             a = ""
         Else
             a = CInt(a)
@@ -341,7 +342,7 @@ Partial Public Class Form2
         T72.Font = FontDialog1.Font
         T72.ForeColor = FontDialog1.Color
         Dim i As Object, a() As Object
-        Dim f As String = Replace(Replace(FontDialog1.Color.ToString, "Color [", ""), "]", "")
+        Dim f As String = ColorTranslator.ToHtml(FontDialog1.Color)
         a = Split(Mid(FontDialog1.Font.ToString, 2, Len(FontDialog1.Font.ToString) - 2), ",")
         For i = LBound(a) To UBound(a)
             Dim k() As Object = Split(a(i), "=")
@@ -387,7 +388,7 @@ Partial Public Class Form2
         Dim a As String = T68.Text
         If IsDBNull(a) = True Then
             a = ""
-        ElseIf IsNumeric(a) = False Then
+        ElseIf ShiZhengShu(a) = False Then
             a = ""
         Else
             a = CInt(a)
@@ -412,7 +413,7 @@ Partial Public Class Form2
         Dim a As String = T69.Text
         If IsDBNull(a) = True Then
             a = ""
-        ElseIf IsNumeric(a) = False Then
+        ElseIf ShiZhengShu(a) = False Then
             a = ""
         Else
             a = CInt(a)
@@ -458,7 +459,7 @@ Partial Public Class Form2
         T10.Font = FontDialog1.Font
         T10.ForeColor = FontDialog1.Color
         Dim i As Object, a() As Object
-        Dim f As String = Replace(Replace(FontDialog1.Color.ToString, "Color [", ""), "]", "")
+        Dim f As String = ColorTranslator.ToHtml(FontDialog1.Color)
         a = Split(Mid(FontDialog1.Font.ToString, 2, Len(FontDialog1.Font.ToString) - 2), ",")
         For i = LBound(a) To UBound(a)
             Dim k() As Object = Split(a(i), "=")
@@ -504,7 +505,7 @@ Partial Public Class Form2
         Dim a As String = T11.Text
         If IsDBNull(a) = True Then
             a = ""
-        ElseIf IsNumeric(a) = False Then
+        ElseIf ShiZhengShu(a) = False Then
             a = ""
         Else
             a = CInt(a)
@@ -528,7 +529,7 @@ Partial Public Class Form2
         Dim a As String = T12.Text
         If IsDBNull(a) = True Then
             a = ""
-        ElseIf IsNumeric(a) = False Then
+        ElseIf ShiZhengShu(a) = False Then
             a = ""
         Else
             a = CInt(a)
@@ -577,7 +578,7 @@ Partial Public Class Form2
         T64.Font = FontDialog1.Font
         T64.ForeColor = FontDialog1.Color
         Dim i As Object, a() As Object
-        Dim f As String = Replace(Replace(FontDialog1.Color.ToString, "Color [", ""), "]", "")
+        Dim f As String = ColorTranslator.ToHtml(FontDialog1.Color)
         a = Split(Mid(FontDialog1.Font.ToString, 2, Len(FontDialog1.Font.ToString) - 2), ",")
         For i = LBound(a) To UBound(a)
             Dim k() As Object = Split(a(i), "=")
@@ -623,7 +624,7 @@ Partial Public Class Form2
         Dim a As String = T65.Text
         If IsDBNull(a) = True Then
             a = ""
-        ElseIf IsNumeric(a) = False Then
+        ElseIf ShiZhengShu(a) = False Then
             a = ""
         Else
             a = CInt(a)
@@ -647,7 +648,7 @@ Partial Public Class Form2
         Dim a As String = T66.Text
         If IsDBNull(a) = True Then
             a = ""
-        ElseIf IsNumeric(a) = False Then
+        ElseIf ShiZhengShu(a) = False Then
             a = ""
         Else
             a = CInt(a)

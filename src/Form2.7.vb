@@ -30,10 +30,10 @@ Partial Public Class Form2
         Else
             ' Non-numeric text is cleared rather than rejected, so the stored value becomes an
             ' empty string.
-            If Not IsNumeric(Con) Then
+            If Not ShiZhengShu(Con) Then
                 Con = ""
             Else
-                ' IsNumeric accepts decimals, and CType rounds half to even: "3.5" becomes 4,
+                ' ShiZhengShu accepts decimals, and CType rounds half to even: "3.5" becomes 4,
                 ' "2.5" becomes 2 and "007" becomes 7. The Integer turns back into plain digits
                 ' when it is assigned to the String.
                 Con = CType(Con, Integer)
@@ -66,7 +66,7 @@ Partial Public Class Form2
         If IsDBNull(Con) Then
             Con = ""
         Else
-            If Not IsNumeric(Con) Then
+            If Not ShiZhengShu(Con) Then
                 Con = ""
             Else
                 Con = CType(Con, Integer)
@@ -95,7 +95,7 @@ Partial Public Class Form2
         If IsDBNull(Con) Then
             Con = ""
         Else
-            If Not IsNumeric(Con) Then
+            If Not ShiZhengShu(Con) Then
                 Con = ""
             Else
                 Con = CType(Con, Integer)
@@ -124,7 +124,7 @@ Partial Public Class Form2
         If IsDBNull(Con) Then
             Con = ""
         Else
-            If Not IsNumeric(Con) Then
+            If Not ShiZhengShu(Con) Then
                 Con = ""
             Else
                 Con = CType(Con, Integer)
@@ -213,8 +213,8 @@ Partial Public Class Form2
         Me.T103.Font = Me.FontDialog1.Font
         Me.T103.ForeColor = Me.FontDialog1.Color
 
-        ' For a named color, Color.ToString gives "Color [Red]", which leaves "Red" here.
-        Dim FontStr As String = Replace(Replace(Me.FontDialog1.Color.ToString, "Color [", ""), "]", "")
+        ' A named color gives "Red" here, any other "#0A141E".
+        Dim FontStr As String = ColorTranslator.ToHtml(Me.FontDialog1.Color)
         Dim i
         Dim Arr1(), Arr2()
         ' Font.ToString looks like "[Font: Name=Arial, Size=9, Units=3, GdiCharSet=1,
@@ -254,7 +254,7 @@ Partial Public Class Form2
             ' A file already under the startup folder is stored relative to it. With StartupPath
             ' "C:\App", the file "C:\App\Music\a.wav" becomes "Music\a.wav", because Right drops
             ' the leading separator.
-            If Strings.Left(SelectFile, Len(DefaultDir)) = DefaultDir Then
+            If Strings.Left(SelectFile, Len(DefaultDir) + 1) = DefaultDir & Path.DirectorySeparatorChar Then
                 SelectFile = Strings.Right(Replace(SelectFile, DefaultDir, ""), Len(Replace(SelectFile, DefaultDir, "")) - 1)
             Else
                 ' Any other file is copied into the Music subfolder, replacing a file of the same
@@ -371,7 +371,7 @@ Partial Public Class Form2
         If IsDBNull(Con) Then
             Con = ""
         Else
-            If Not IsNumeric(Con) Then
+            If Not ShiZhengShu(Con) Then
                 Con = ""
             Else
                 Con = CType(Con, Integer)
@@ -400,7 +400,7 @@ Partial Public Class Form2
         If IsDBNull(Con) Then
             Con = ""
         Else
-            If Not IsNumeric(Con) Then
+            If Not ShiZhengShu(Con) Then
                 Con = ""
             Else
                 Con = CType(Con, Integer)
@@ -485,9 +485,11 @@ Partial Public Class Form2
                     Dim TImg As Image
                     ' Other images pass through GetMinPic and are saved under the images subfolder
                     ' with their original file name.
-                    TImg = GetMinPic(System.Drawing.Image.FromFile(Me.OpenFileDialog1.FileName))
+                    Dim src As Image = System.Drawing.Image.FromFile(Me.OpenFileDialog1.FileName)
+                    TImg = GetMinPic(src)
 
                     TImg.Save(DesktopDirs & GetFileName(Me.OpenFileDialog1.FileName))
+                    TImg.Dispose() : src.Dispose()
                     TImg = Nothing
 
                     ' T106 is assigned only after the save succeeds. A failed load or save
@@ -542,7 +544,7 @@ Partial Public Class Form2
         Dim SelectFile As String = Me.OpenFileDialog1.FileName
         If SelectFile = "" Then
         Else
-            If Strings.Left(SelectFile, Len(DefaultDir)) = DefaultDir Then
+            If Strings.Left(SelectFile, Len(DefaultDir) + 1) = DefaultDir & Path.DirectorySeparatorChar Then
                 SelectFile = Strings.Right(Replace(SelectFile, DefaultDir, ""), Len(Replace(SelectFile, DefaultDir, "")) - 1)
             Else
                 File.Copy(SelectFile, Application.StartupPath & "/Music/" & GetFileName(Me.OpenFileDialog1.FileName), True)
@@ -594,7 +596,7 @@ Partial Public Class Form2
         If IsDBNull(Con) Then
             Con = ""
         Else
-            If Not IsNumeric(Con) Then
+            If Not ShiZhengShu(Con) Then
                 Con = ""
             Else
                 Con = CType(Con, Integer)
@@ -623,7 +625,7 @@ Partial Public Class Form2
         If IsDBNull(Con) Then
             Con = ""
         Else
-            If Not IsNumeric(Con) Then
+            If Not ShiZhengShu(Con) Then
                 Con = ""
             Else
                 Con = CType(Con, Integer)
@@ -652,7 +654,7 @@ Partial Public Class Form2
         If IsDBNull(Con) Then
             Con = ""
         Else
-            If Not IsNumeric(Con) Then
+            If Not ShiZhengShu(Con) Then
                 Con = ""
             Else
                 Con = CType(Con, Integer)
@@ -681,7 +683,7 @@ Partial Public Class Form2
         If IsDBNull(Con) Then
             Con = ""
         Else
-            If Not IsNumeric(Con) Then
+            If Not ShiZhengShu(Con) Then
                 Con = ""
             Else
                 Con = CType(Con, Integer)

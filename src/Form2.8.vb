@@ -21,9 +21,8 @@ Partial Public Class Form2
         T110.Font = FontDialog1.Font
         T110.ForeColor = FontDialog1.Color
         Dim BaseStr As String
-        ' Color.ToString gives "Color [Red]" for a named colour, so stripping the wrapper leaves
-        ' just "Red".
-        BaseStr = Replace(Replace(FontDialog1.Color.ToString, "Color [", ""), "]", "")
+        ' The colour in HTML form: "Red" for a named colour, "#0A141E" for any other.
+        BaseStr = ColorTranslator.ToHtml(FontDialog1.Color)
         ' Font.ToString looks like "[Font: Name=F, Size=9, Units=3, GdiCharSet=1,
         ' GdiVerticalFont=False]". Mid strips the outer brackets, and each comma piece keeps only
         ' its text after "=".
@@ -66,7 +65,7 @@ Partial Public Class Form2
         T114.Font = FontDialog1.Font
         T114.ForeColor = FontDialog1.Color
         Dim BaseStr As String
-        BaseStr = Replace(Replace(FontDialog1.Color.ToString, "Color [", ""), "]", "")
+        BaseStr = ColorTranslator.ToHtml(FontDialog1.Color)
         Dim ArrBase() As String = Split(Mid(FontDialog1.Font.ToString, 2, Len(FontDialog1.Font.ToString) - 2), ",")
         Dim ArrStr() As String
         For i As Integer = LBound(ArrBase) To UBound(ArrBase)
@@ -240,8 +239,10 @@ Partial Public Class Form2
                     ' Pictures from elsewhere are passed through GetMinPic1 and saved under the
                     ' same file name in the program's images folder. A file of that name already
                     ' there becomes the target of the save.
-                    Dim img As Image = GetMinPic1(Image.FromFile(OpenFileDialog1.FileName))
+                    Dim src As Image = Image.FromFile(OpenFileDialog1.FileName)
+                    Dim img As Image = GetMinPic1(src)
                     img.Save(filePath & System.IO.Path.GetFileName(OpenFileDialog1.FileName))
+                    img.Dispose() : src.Dispose()
                     img = Nothing
                     ' This branch stores forward slashes, while the branch above keeps the
                     ' backslashes of the picked path, so both forms can appear in the database.
@@ -266,19 +267,17 @@ Partial Public Class Form2
         cn.Open()
         Dim BaseStr As String
         BaseStr = T123.Text
-        ' A String is never DBNull, so in practice only the IsNumeric test decides.
+        ' A String is never DBNull, so in practice only the ShiZhengShu test decides.
         If IsDBNull(BaseStr) Then
             BaseStr = ""
         Else
             ' Any non-numeric text, including "" and a lone "-", is cleared. Typing a negative
             ' number character by character is therefore not possible, and typing "1." snaps back
             ' to "1".
-            If IsNumeric(BaseStr) = False Then
+            If ShiZhengShu(BaseStr) = False Then
                 BaseStr = ""
             Else
                 ' Converting to Integer rounds to even: "3.7" becomes "4" and "2.5" becomes "2".
-                ' Text that IsNumeric accepts but that lies beyond Integer range throws
-                ' OverflowException here, before anything is written.
                 BaseStr = CType(BaseStr, Integer)
             End If
         End If
@@ -305,7 +304,7 @@ Partial Public Class Form2
         If IsDBNull(BaseStr) Then
             BaseStr = ""
         Else
-            If IsNumeric(BaseStr) = False Then
+            If ShiZhengShu(BaseStr) = False Then
                 BaseStr = ""
             Else
                 BaseStr = CType(BaseStr, Integer)
@@ -331,7 +330,7 @@ Partial Public Class Form2
         If IsDBNull(BaseStr) Then
             BaseStr = ""
         Else
-            If IsNumeric(BaseStr) = False Then
+            If ShiZhengShu(BaseStr) = False Then
                 BaseStr = ""
             Else
                 BaseStr = CType(BaseStr, Integer)
@@ -357,7 +356,7 @@ Partial Public Class Form2
         If IsDBNull(BaseStr) Then
             BaseStr = ""
         Else
-            If IsNumeric(BaseStr) = False Then
+            If ShiZhengShu(BaseStr) = False Then
                 BaseStr = ""
             Else
                 BaseStr = CType(BaseStr, Integer)
@@ -416,8 +415,10 @@ Partial Public Class Form2
                     T128.Text = Microsoft.VisualBasic.Right(Replace(OpenFileDialog1.FileName, Application.StartupPath, ""), Len(Replace(OpenFileDialog1.FileName, Application.StartupPath, "")) - 1)
                 Else
                     Dim filePath As String = Application.StartupPath() & "/images/"
-                    Dim img As Image = GetMinPic1(Image.FromFile(OpenFileDialog1.FileName))
+                    Dim src As Image = Image.FromFile(OpenFileDialog1.FileName)
+                    Dim img As Image = GetMinPic1(src)
                     img.Save(filePath & System.IO.Path.GetFileName(OpenFileDialog1.FileName))
+                    img.Dispose() : src.Dispose()
                     img = Nothing
                     T128.Text = "images/" & System.IO.Path.GetFileName(OpenFileDialog1.FileName)
                 End If
@@ -436,7 +437,7 @@ Partial Public Class Form2
         If IsDBNull(BaseStr) Then
             BaseStr = ""
         Else
-            If IsNumeric(BaseStr) = False Then
+            If ShiZhengShu(BaseStr) = False Then
                 BaseStr = ""
             Else
                 BaseStr = CType(BaseStr, Integer)
@@ -462,7 +463,7 @@ Partial Public Class Form2
         If IsDBNull(BaseStr) Then
             BaseStr = ""
         Else
-            If IsNumeric(BaseStr) = False Then
+            If ShiZhengShu(BaseStr) = False Then
                 BaseStr = ""
             Else
                 BaseStr = CType(BaseStr, Integer)
@@ -488,7 +489,7 @@ Partial Public Class Form2
         If IsDBNull(BaseStr) Then
             BaseStr = ""
         Else
-            If IsNumeric(BaseStr) = False Then
+            If ShiZhengShu(BaseStr) = False Then
                 BaseStr = ""
             Else
                 BaseStr = CType(BaseStr, Integer)
@@ -514,7 +515,7 @@ Partial Public Class Form2
         If IsDBNull(BaseStr) Then
             BaseStr = ""
         Else
-            If IsNumeric(BaseStr) = False Then
+            If ShiZhengShu(BaseStr) = False Then
                 BaseStr = ""
             Else
                 BaseStr = CType(BaseStr, Integer)
@@ -573,8 +574,10 @@ Partial Public Class Form2
                     T134.Text = Microsoft.VisualBasic.Right(Replace(OpenFileDialog1.FileName, Application.StartupPath, ""), Len(Replace(OpenFileDialog1.FileName, Application.StartupPath, "")) - 1)
                 Else
                     Dim filePath As String = Application.StartupPath() & "/images/"
-                    Dim img As Image = GetMinPic1(Image.FromFile(OpenFileDialog1.FileName))
+                    Dim src As Image = Image.FromFile(OpenFileDialog1.FileName)
+                    Dim img As Image = GetMinPic1(src)
                     img.Save(filePath & System.IO.Path.GetFileName(OpenFileDialog1.FileName))
+                    img.Dispose() : src.Dispose()
                     img = Nothing
                     T134.Text = "images/" & System.IO.Path.GetFileName(OpenFileDialog1.FileName)
                 End If
@@ -593,7 +596,7 @@ Partial Public Class Form2
         If IsDBNull(BaseStr) Then
             BaseStr = ""
         Else
-            If IsNumeric(BaseStr) = False Then
+            If ShiZhengShu(BaseStr) = False Then
                 BaseStr = ""
             Else
                 BaseStr = CType(BaseStr, Integer)
@@ -619,7 +622,7 @@ Partial Public Class Form2
         If IsDBNull(BaseStr) Then
             BaseStr = ""
         Else
-            If IsNumeric(BaseStr) = False Then
+            If ShiZhengShu(BaseStr) = False Then
                 BaseStr = ""
             Else
                 BaseStr = CType(BaseStr, Integer)
@@ -645,7 +648,7 @@ Partial Public Class Form2
         If IsDBNull(BaseStr) Then
             BaseStr = ""
         Else
-            If IsNumeric(BaseStr) = False Then
+            If ShiZhengShu(BaseStr) = False Then
                 BaseStr = ""
             Else
                 BaseStr = CType(BaseStr, Integer)

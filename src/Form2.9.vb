@@ -20,12 +20,12 @@ Partial Public Class Form2
         Else
             ' Empty or non-numeric input, such as "abc", is saved as an empty string rather than
             ' rejected.
-            If IsNumeric(v1) = False Then
+            If ShiZhengShu(v1) = False Then
                 v1 = ""
             Else
                 ' CInt rounds halves to even, so "2.5" is saved as 2 and "3.5" as 4, and " 7 "
                 ' becomes "7". A numeric string beyond the Integer range, such as "3000000000",
-                ' makes CInt throw before anything is saved.
+                ' was cleared above.
                 v1 = CInt(v1)
             End If
         End If

@@ -15,6 +15,14 @@ Public Class Form2Tests
                    settings.TJ18.Value = 5
                    Assert.Equal("第一届", Ui.Query("select Q25 from qnbase where Q0=1"))
                    Assert.Equal("5", Ui.Query("select Q18 from jiangxiang"))
+                   ' A number past the Integer range is cleared like any other text.
+                   settings.T23.Text = "99999999999"
+                   Assert.Equal("|", settings.T23.Text & "|" & Ui.Query("select Q23 from qnbase"))
+                   ' A colour without a name keeps the ten fields of the font setting.
+                   settings.B21.ForeColor = Color.FromArgb(10, 20, 30)
+                   settings.B21.PerformClick()
+                   Dim font As String() = Ui.Query("select Q21 from qnbase").ToString.Split(","c)
+                   Assert.Equal({"#0A141E", "10"}, {font(0), CStr(font.Length)})
                End Sub)
     End Sub
 
@@ -53,7 +61,11 @@ Public Class Form2Tests
                    Ui.FileName = picture
                    settings.Button1.PerformClick()
                    Ui.FileName = sound
+                   ' Windows' file dialog leaves its own folder current.
+                   Environment.CurrentDirectory = Path.GetTempPath()
                    settings.B4.PerformClick()
+                   Dim player = GetType(Form2).GetField("SoundPlayer", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(settings)
+                   Assert.True(player.IsLoadCompleted)
                    Assert.Equal("images/bg.png|Music/ding.wav", Ui.Query("select Q1||'|'||Q17 from qnbase"))
                    Assert.True(File.Exists(Path.Combine(Ui.Folder(), "images", "bg.png")))
                    Assert.True(File.Exists(Path.Combine(Ui.Folder(), "Music", "ding.wav")))

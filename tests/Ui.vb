@@ -91,6 +91,9 @@ Public Module Ui
                 ' Mono's file dialog: its editable box takes the file name.
                 AllControls(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
                 AllControls(f).OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
+            ElseIf f.GetType().Name = "DialogForm" Then
+                ' Any other dialog, such as the font dialog, is cancelled.
+                AllControls(f).OfType(Of Button).First(Function(b) b.Text = "Cancel").PerformClick()
             End If
         Next
     End Sub
