@@ -18,11 +18,14 @@ Public Class Form5
         ' One entry per Q11 and Q6 pair, highest Q11 first. The Q6 value becomes SelectedValue.
         strSQL2.CommandText = "Select distinct Q11,Q6 From shuju order by Q11 desc"
         da1 = New OleDbDataAdapter(strSQL2)
-        da1.Fill(ds1, "shuju")
+        Try
+            da1.Fill(ds1, "shuju")
+        Finally
+            cnn1.Close()
+        End Try
         ComboBox1.DisplayMember = "Q11"
         ComboBox1.ValueMember = "Q6"
         ComboBox1.DataSource = ds1.Tables(0)
-        cnn1.Close()
         cnn1 = Nothing
     End Sub
 
@@ -39,9 +42,12 @@ Public Class Form5
         ' OleDb parameters match by position, so the "?" name is ignored.
         strSQL2.Parameters.AddWithValue("?", ComboBox1.Text)
         da1 = New OleDbDataAdapter(strSQL2)
-        da1.Fill(ds1, "shuju")
+        Try
+            da1.Fill(ds1, "shuju")
+        Finally
+            cnn1.Close()
+        End Try
         DataGridView1.DataSource = ds1.Tables(0)
-        cnn1.Close()
         cnn1 = Nothing
     End Sub
     Private Sub B2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B2.Click
@@ -50,15 +56,18 @@ Public Class Form5
         Dim dta1 As OleDbCommand
         cnn1.ConnectionString = DB_CnStr()
         cnn1.Open()
-        strSQL1 = "delete * from shuju"
-        dta1 = New OleDbCommand(strSQL1, cnn1)
-        dta1.ExecuteNonQuery()
-        ' Rows are deleted before the counter restarts at 1, so new Q0 numbers cannot repeat
-        ' stored ones.
-        strSQL1 = "Alter TABLE shuju Alter COLUMN q0 COUNTER (1, 1)"
-        dta1 = New OleDbCommand(strSQL1, cnn1)
-        dta1.ExecuteNonQuery()
-        cnn1.Close()
+        Try
+            strSQL1 = "delete * from shuju"
+            dta1 = New OleDbCommand(strSQL1, cnn1)
+            dta1.ExecuteNonQuery()
+            ' Rows are deleted before the counter restarts at 1, so new Q0 numbers cannot repeat
+            ' stored ones.
+            strSQL1 = "Alter TABLE shuju Alter COLUMN q0 COUNTER (1, 1)"
+            dta1 = New OleDbCommand(strSQL1, cnn1)
+            dta1.ExecuteNonQuery()
+        Finally
+            cnn1.Close()
+        End Try
         cnn1 = Nothing
         Me.ShujuTableAdapter.Fill(Me.DbDataSet.shuju)
         DataGridView1.DataSource = Nothing
@@ -81,15 +90,18 @@ Public Class Form5
         Dim dbs As DAO.DBEngine = New DAO.DBEngineClass()
         Dim mydb As DAO.Database
         mydb = dbs.Workspaces(0).OpenDatabase(db, False, False, ";pwd=YOUR_DB_PASSWORD")
-        ' SELECT INTO creates a new sheet, so any earlier export with the same name is deleted
-        ' first.
-        If Dir(excelfile) <> "" Then Kill(excelfile)
-        ' Quotes in the period are doubled because this statement is built as text, not passed as
-        ' a parameter. The target is an Excel 4.0 sheet.
-        mydb.Execute("SELECT Q0 as 序号,Q6 as 抽奖形式,Q11 as 奖期,Q2 as 奖项名,Q4 as 中奖号码,Q10 as 奖品,Q7 as 轮数,Q5 as 图片地址,Q3 as 抽奖时间 " & _
-        "INTO [Excel 4.0;DATABASE=" & excelfile & "].[" & worksheet & "] " & _
-        "FROM [" & tb & "]  where q11='" & Replace(ComboBox1.Text, "'", "''") & "'")
-        mydb.Close()
+        Try
+            ' SELECT INTO creates a new sheet, so any earlier export with the same name is deleted
+            ' first.
+            If Dir(excelfile) <> "" Then Kill(excelfile)
+            ' Quotes in the period are doubled because this statement is built as text, not passed
+            ' as a parameter. The target is an Excel 4.0 sheet.
+            mydb.Execute("SELECT Q0 as 序号,Q6 as 抽奖形式,Q11 as 奖期,Q2 as 奖项名,Q4 as 中奖号码,Q10 as 奖品,Q7 as 轮数,Q5 as 图片地址,Q3 as 抽奖时间 " & _
+            "INTO [Excel 4.0;DATABASE=" & excelfile & "].[" & worksheet & "] " & _
+            "FROM [" & tb & "]  where q11='" & Replace(ComboBox1.Text, "'", "''") & "'")
+        Finally
+            mydb.Close()
+        End Try
         mydb = Nothing
         MsgBox("成功导出【数据" + Replace(Replace(Replace(Replace(Replace(ComboBox1.Text, "/", ""), "\", ""), ":", ""), "-", ""), " ", "") + ".xls】，请到软件目录查看")
     End Sub
