@@ -1,8 +1,5 @@
-Imports ADODB
-Imports DAO
 Imports System.IO
 Partial Public Class Form2
-    Inherits System.Windows.Forms.Form
 
     Dim MingDanUrl As String
     ''' <summary>

@@ -1,7 +1,6 @@
 Imports System.IO
 Imports System.Data.OleDb
 Partial Public Class Form2
-    Inherits System.Windows.Forms.Form
 
 #Region "音乐设置"
     ''' <summary>

@@ -3,7 +3,6 @@ Imports System.IO
 Imports System.IO.Path
 
 Partial Public Class Form2
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Every handler below writes its control's value to the database as soon as the value changes.

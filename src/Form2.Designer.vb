@@ -3509,7 +3509,6 @@ Partial Class Form2
     Friend WithEvents T14 As System.Windows.Forms.TextBox
     Friend WithEvents Button10 As System.Windows.Forms.Button
     Friend WithEvents Button9 As System.Windows.Forms.Button
-    Friend WithEvents AxShockwaveFlash1 As AxShockwaveFlashObjects.AxShockwaveFlash
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents T7 As System.Windows.Forms.NumericUpDown
     Friend WithEvents Label5 As System.Windows.Forms.Label

@@ -2,7 +2,6 @@ Imports System.Data.OleDb
 
 Partial Public Class Form2
 
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Lets the operator pick a font and colour, shows them on the button itself, and stores them

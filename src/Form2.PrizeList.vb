@@ -1,11 +1,5 @@
 Imports System.Data.OleDb
-Imports System.Drawing.Color
-Imports System.IO.Ports
-Imports System.Runtime.InteropServices ' DllImport
-Imports System.IO ' StreamReader
-Imports System.Drawing.Drawing2D ' 用于指定线头的 LineCap
 Partial Public Class Form2
-    Inherits System.Windows.Forms.Form
 #Region "奖项管理"
 
     ''' <summary>

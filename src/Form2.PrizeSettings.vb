@@ -1,15 +1,6 @@
-Imports System
-Imports System.IO
-Imports System.Security.Cryptography
-Imports System.Runtime.Serialization.Formatters.Binary
-Imports System.Reflection.Assembly
 Imports System.Data.OleDb
-Imports ADODB
-Imports System.Management
-Imports System.globalization
 
 Partial Public Class Form2
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' JiangXiangID is the [q0] key of the jiangxiang row that every handler updates.

@@ -1,8 +1,4 @@
-Imports AxShockwaveFlashObjects.AxShockwaveFlash
-Imports System.Management
-
 Partial Public Class Form2
-    Inherits System.Windows.Forms.Form
 
     '传图片
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click

@@ -1,8 +1,6 @@
 Imports System.Data.OleDb
-Imports ADODB
 
 Partial Public Class Form2
-    Inherits System.Windows.Forms.Form
 
     Private Sub T138_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T138.TextChanged
         Dim temp_conn As New OleDbConnection

@@ -1,12 +1,7 @@
-Imports System.Drawing.Imaging
-Imports System.Management
-Imports System.Drawing.Drawing2D
-Imports System.IO.Ports
 Imports System.Data.OleDb
 
 
 Partial Public Class Form2
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Fills the settings window from the qnbase row whose Q0 is 1. Each column follows one rule:

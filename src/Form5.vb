@@ -1,4 +1,4 @@
-Imports system.data.oledb
+Imports System.Data.OleDb
 Public Class Form5
 
     Private Sub Form5_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
