@@ -283,7 +283,6 @@ Public Class Form1
             Dim cn As OleDbConnection = New OleDbConnection
             cn.ConnectionString = DB_CnStr()
             cn.Open()
-            cmd = New OleDbCommand
             ' '-1' in q91 makes the next start show "启动抽奖". Only the row with q0=1 is used, here
             ' and in every query.
             Dim sqlstr As String = "update qnbase set [q91]='-1',[q92]='0' where [q0]=1"

@@ -39,7 +39,6 @@ Partial Public Class Form2
         ' event, so it stops after one level.
         TJ39.Text = sess
 
-        Rd = New OleDb.OleDbCommand
         ' Prize-tier limits go to the jiangxiang row chosen by JiangXiangID, not to qnbase.
         sess = "update jiangxiang set [q39]='" + TJ39.Text + "' where [q0]=" + CStr(JiangXiangID) + ""
         Rd = New OleDb.OleDbCommand(sess, Cn)
@@ -67,7 +66,6 @@ Partial Public Class Form2
         End If
         TJ40.Text = sess
 
-        Rd = New OleDb.OleDbCommand
         sess = "update jiangxiang set [q40]='" + TJ40.Text + "' where [q0]=" + CStr(JiangXiangID) + ""
         Rd = New OleDb.OleDbCommand(sess, Cn)
         Rd.ExecuteNonQuery()
@@ -100,7 +98,6 @@ Partial Public Class Form2
         End If
         TJ41.Text = sess
 
-        Rd = New OleDb.OleDbCommand
         sess = "update jiangxiang set [q41]='" + TJ41.Text + "' where [q0]=" + CStr(JiangXiangID) + ""
         Rd = New OleDb.OleDbCommand(sess, Cn)
         Rd.ExecuteNonQuery()
@@ -130,7 +127,6 @@ Partial Public Class Form2
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
-        Rd = New OleDb.OleDbCommand
         ' qnbase holds a single settings row, and every global option is written to the row with
         ' [q0]=1.
         sqlstr = "update qnbase set [q22]='" + S + "' where [q0]=1"
@@ -166,7 +162,6 @@ Partial Public Class Form2
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
-        Rd = New OleDb.OleDbCommand
         sqlstr = "update qnbase set [q13]='" + S + "' where [q0]=1"
         Rd = New OleDb.OleDbCommand(sqlstr, Cn)
         Rd.ExecuteNonQuery()
@@ -193,7 +188,6 @@ Partial Public Class Form2
         End If
         T42.Text = sess
 
-        Rd = New OleDb.OleDbCommand
         Dim sqlstr As String
         sqlstr = "update qnbase set [q42]='" + T42.Text + "' where [q0]=1"
         Rd = New OleDb.OleDbCommand(sqlstr, Cn)
@@ -221,7 +215,6 @@ Partial Public Class Form2
         End If
         T43.Text = sess
 
-        Rd = New OleDb.OleDbCommand
         Dim sqlstr As String
         sqlstr = "update qnbase set [q43]='" + T43.Text + "' where [q0]=1"
         Rd = New OleDb.OleDbCommand(sqlstr, Cn)
@@ -243,7 +236,6 @@ Partial Public Class Form2
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
-        Rd = New OleDb.OleDbCommand
         sqlstr = "update qnbase set [q15]='" + CStr(T15.Value) + "' where [q0]=1"
         Rd = New OleDb.OleDbCommand(sqlstr, Cn)
         Rd.ExecuteNonQuery()
@@ -260,7 +252,6 @@ Partial Public Class Form2
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
-        Rd = New OleDb.OleDbCommand
         ' OLE DB binds "?" placeholders by position, not by name. The parameter order must match
         ' the order of the placeholders in the SQL.
         sqlstr = "update qnbase set [q16]=? where [q0]=1"
@@ -280,7 +271,6 @@ Partial Public Class Form2
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
-        Rd = New OleDb.OleDbCommand
         sqlstr = "update qnbase set [q20]=? where [q0]=1"
         Rd = New OleDb.OleDbCommand(sqlstr, Cn)
         Rd.Parameters.AddWithValue("?", CStr(T20.Text()))
@@ -344,7 +334,6 @@ Partial Public Class Form2
             sess = sess + ",0"
         End If
 
-        Rd = New OleDb.OleDbCommand
         sqlstr = "update qnbase set [q21]=? where [q0]=1"
         Rd = New OleDb.OleDbCommand(sqlstr, Cn)
         Rd.Parameters.AddWithValue("?", CStr(sess))
@@ -371,7 +360,6 @@ Partial Public Class Form2
         End If
         T23.Text = sess
 
-        Rd = New OleDb.OleDbCommand
         Dim sqlstr As String
         sqlstr = "update qnbase set [q23]='" + T23.Text + "' where [q0]=1"
         Rd = New OleDb.OleDbCommand(sqlstr, Cn)
@@ -398,7 +386,6 @@ Partial Public Class Form2
         End If
         T24.Text = sess
 
-        Rd = New OleDb.OleDbCommand
         Dim sqlstr As String
         sqlstr = "update qnbase set [q24]='" + T24.Text + "' where [q0]=1"
         Rd = New OleDb.OleDbCommand(sqlstr, Cn)
@@ -416,7 +403,6 @@ Partial Public Class Form2
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
-        Rd = New OleDb.OleDbCommand
         sqlstr = "update qnbase set [q25]=? where [q0]=1"
         Rd = New OleDb.OleDbCommand(sqlstr, Cn)
         Rd.Parameters.AddWithValue("?", CStr(T25.Text()))
@@ -476,7 +462,6 @@ Partial Public Class Form2
         End If
 
 
-        Rd = New OleDb.OleDbCommand
         sqlstr = "update qnbase set [q26]=? where [q0]=1"
         Rd = New OleDb.OleDbCommand(sqlstr, Cn)
         Rd.Parameters.AddWithValue("?", CStr(sess))
@@ -503,7 +488,6 @@ Partial Public Class Form2
         End If
         T28.Text = sess
 
-        Rd = New OleDb.OleDbCommand
         Dim sqlstr As String
         sqlstr = "update qnbase set [q28]='" + T28.Text + "' where [q0]=1"
         Rd = New OleDb.OleDbCommand(sqlstr, Cn)
@@ -530,7 +514,6 @@ Partial Public Class Form2
         End If
         T29.Text = sess
 
-        Rd = New OleDb.OleDbCommand
         Dim sqlstr As String
         sqlstr = "update qnbase set [q29]='" + T29.Text + "' where [q0]=1"
         Rd = New OleDb.OleDbCommand(sqlstr, Cn)
@@ -551,7 +534,6 @@ Partial Public Class Form2
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
-        Rd = New OleDb.OleDbCommand
         sqlstr = "update qnbase set [q1]=? where [q0]=1"
         Rd = New OleDb.OleDbCommand(sqlstr, Cn)
         Rd.Parameters.AddWithValue("?", CStr(TextBox1.Text()))
@@ -665,7 +647,6 @@ Partial Public Class Form2
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
-        Rd = New OleDb.OleDbCommand
         sqlstr = "update qnbase set [q2]=? where [q0]=1"
         Rd = New OleDb.OleDbCommand(sqlstr, Cn)
         Rd.Parameters.AddWithValue("?", CStr(T2.Text()))
@@ -683,7 +664,6 @@ Partial Public Class Form2
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
-        Rd = New OleDb.OleDbCommand
         sqlstr = "update qnbase set [q3]=? where [q0]=1"
         Rd = New OleDb.OleDbCommand(sqlstr, Cn)
         Rd.Parameters.AddWithValue("?", CStr(T3.Text()))
@@ -710,7 +690,6 @@ Partial Public Class Form2
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
-        Rd = New OleDb.OleDbCommand
         sqlstr = "update qnbase set [q5]='" + S + "' where [q0]=1"
         Rd = New OleDb.OleDbCommand(sqlstr, Cn)
         Rd.ExecuteNonQuery()
@@ -727,7 +706,6 @@ Partial Public Class Form2
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
-        Rd = New OleDb.OleDbCommand
         sqlstr = "update qnbase set [q6]='" + CStr(T6.Value) + "' where [q0]=1"
         Rd = New OleDb.OleDbCommand(sqlstr, Cn)
         Rd.ExecuteNonQuery()
@@ -745,7 +723,6 @@ Partial Public Class Form2
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
-        Rd = New OleDb.OleDbCommand
         sqlstr = "update qnbase set [q7]='" + CStr(T7.Value) + "' where [q0]=1"
         Rd = New OleDb.OleDbCommand(sqlstr, Cn)
         Rd.ExecuteNonQuery()
@@ -762,7 +739,6 @@ Partial Public Class Form2
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
-        Rd = New OleDb.OleDbCommand
         sqlstr = "update qnbase set [q17]=? where [q0]=1"
         Rd = New OleDb.OleDbCommand(sqlstr, Cn)
         Rd.Parameters.AddWithValue("?", CStr(T17.Text()))
@@ -831,7 +807,6 @@ Partial Public Class Form2
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
-        Rd = New OleDb.OleDbCommand
         sqlstr = "update qnbase set [q8]=? where [q0]=1"
         Rd = New OleDb.OleDbCommand(sqlstr, Cn)
         Rd.Parameters.AddWithValue("?", CStr(T8.Text()))

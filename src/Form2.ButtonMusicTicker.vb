@@ -52,7 +52,6 @@ Partial Public Class Form2
         MyConnection.ConnectionString = DB_CnStr() '连接字符串
         MyConnection.Open() '打开数据库连接
         '添加记录
-        MyCommand = New OleDbCommand
         ' Every setting lives in the single row whose q0 is 1. If that row is missing, zero rows
         ' are updated, and since the count is ignored, nothing reports it.
         strSQL = "update qnbase set [q57]='" & tok & "' where [q0]=1"
@@ -69,7 +68,6 @@ Partial Public Class Form2
         MyConnection.ConnectionString = DB_CnStr() '连接字符串
         MyConnection.Open() '打开数据库连接
         '添加记录
-        MyCommand = New OleDbCommand
         ' Free text is passed as a parameter, and OleDb binds "?" by position, so the single
         ' AddWithValue fills it. This runs on every keystroke, and an empty box stores an empty
         ' string.
@@ -121,7 +119,6 @@ Partial Public Class Form2
         MyConnection.ConnectionString = DB_CnStr() '连接字符串
         MyConnection.Open() '打开数据库连接
         '添加记录
-        MyCommand = New OleDbCommand
         Dim strSQL As String = "update qnbase set [q14]=? where [q0]=1"
         MyCommand = New OleDbCommand(strSQL, MyConnection)
         MyCommand.Parameters.AddWithValue("?", T14.Text)
@@ -184,7 +181,6 @@ Partial Public Class Form2
         ' deeper.
         T59.Text = txt1
         '添加记录
-        MyCommand = New OleDbCommand
         Dim strSQL As String = "update qnbase set [q59]='" & T59.Text & "' where [q0]=1"
         MyCommand = New OleDbCommand(strSQL, MyConnection)
         MyCommand.ExecuteNonQuery()
@@ -210,7 +206,6 @@ Partial Public Class Form2
         End If
         T60.Text = txt1
         '添加记录
-        MyCommand = New OleDbCommand
         Dim strSQL As String = "update qnbase set [q60]='" & T60.Text & "' where [q0]=1"
         MyCommand = New OleDbCommand(strSQL, MyConnection)
         MyCommand.ExecuteNonQuery()
@@ -236,7 +231,6 @@ Partial Public Class Form2
         End If
         T61.Text = txt1
         '添加记录
-        MyCommand = New OleDbCommand
         Dim strSQL As String = "update qnbase set [q61]='" & T61.Text & "' where [q0]=1"
         MyCommand = New OleDbCommand(strSQL, MyConnection)
         MyCommand.ExecuteNonQuery()
@@ -262,7 +256,6 @@ Partial Public Class Form2
         End If
         T62.Text = txt1
         '添加记录
-        MyCommand = New OleDbCommand
         Dim strSQL As String = "update qnbase set [q62]='" & T62.Text & "' where [q0]=1"
         MyCommand = New OleDbCommand(strSQL, MyConnection)
         MyCommand.ExecuteNonQuery()
@@ -278,7 +271,6 @@ Partial Public Class Form2
         MyConnection.ConnectionString = DB_CnStr() '连接字符串
         MyConnection.Open() '打开数据库连接
         '添加记录
-        MyCommand = New OleDbCommand
         Dim strSQL As String = "update qnbase set [q4]=? where [q0]=1"
         MyCommand = New OleDbCommand(strSQL, MyConnection)
         MyCommand.Parameters.AddWithValue("?", T4.Text)
@@ -326,7 +318,6 @@ Partial Public Class Form2
         MyConnection.ConnectionString = DB_CnStr() '连接字符串
         MyConnection.Open() '打开数据库连接
         '添加记录
-        MyCommand = New OleDbCommand
         strSQL = "update qnbase set [q76]='" & tok & "' where [q0]=1"
         MyCommand = New OleDbCommand(strSQL, MyConnection)
         MyCommand.ExecuteNonQuery()
@@ -392,7 +383,6 @@ Partial Public Class Form2
         Else
             Tstr = Tstr & ",0"
         End If
-        MyCommand = New OleDbCommand
         strSQL = "update qnbase set [q77]=? where [q0]=1"
         MyCommand = New OleDbCommand(strSQL, MyConnection)
         MyCommand.Parameters.AddWithValue("?", Tstr)
@@ -419,7 +409,6 @@ Partial Public Class Form2
         End If
         T78.Text = txt1
         '添加记录
-        MyCommand = New OleDbCommand
         Dim strSQL As String = "update qnbase set [q78]='" & T78.Text & "' where [q0]=1"
         MyCommand = New OleDbCommand(strSQL, MyConnection)
         MyCommand.ExecuteNonQuery()
@@ -445,7 +434,6 @@ Partial Public Class Form2
         End If
         T79.Text = txt1
         '添加记录
-        MyCommand = New OleDbCommand
         Dim strSQL As String = "update qnbase set [q79]='" & T79.Text & "' where [q0]=1"
         MyCommand = New OleDbCommand(strSQL, MyConnection)
         MyCommand.ExecuteNonQuery()
@@ -471,7 +459,6 @@ Partial Public Class Form2
         End If
         T80.Text = txt1
         '添加记录
-        MyCommand = New OleDbCommand
         Dim strSQL As String = "update qnbase set [q80]='" & T80.Text & "' where [q0]=1"
         MyCommand = New OleDbCommand(strSQL, MyConnection)
         MyCommand.ExecuteNonQuery()
@@ -497,7 +484,6 @@ Partial Public Class Form2
         End If
         T81.Text = txt1
         '添加记录
-        MyCommand = New OleDbCommand
         Dim strSQL As String = "update qnbase set [q81]='" & T81.Text & "' where [q0]=1"
         MyCommand = New OleDbCommand(strSQL, MyConnection)
         MyCommand.ExecuteNonQuery()
@@ -513,7 +499,6 @@ Partial Public Class Form2
         MyConnection.Open() '打开数据库连接
 
         '添加记录
-        MyCommand = New OleDbCommand
         Dim strSQL As String = "update qnbase set [q101]=? where [q0]=1"
         MyCommand = New OleDbCommand(strSQL, MyConnection)
         MyCommand.Parameters.AddWithValue("?", T101.Text)
@@ -532,7 +517,6 @@ Partial Public Class Form2
         MyConnection.ConnectionString = DB_CnStr() '连接字符串
         MyConnection.Open() '打开数据库连接
         '添加记录
-        MyCommand = New OleDbCommand
         ' The number is stored as quoted text, like the other whole-number fields.
         Dim strSQL As String = "update qnbase set [q102]='" & T102.Value & "' where [q0]=1"
         MyCommand = New OleDbCommand(strSQL, MyConnection)
@@ -556,7 +540,6 @@ Partial Public Class Form2
         MyConnection.ConnectionString = DB_CnStr() '连接字符串
         MyConnection.Open() '打开数据库连接
         '添加记录
-        MyCommand = New OleDbCommand
         strSQL = "update qnbase set [q82]='" & tok & "' where [q0]=1"
         MyCommand = New OleDbCommand(strSQL, MyConnection)
         MyCommand.ExecuteNonQuery()
@@ -610,7 +593,6 @@ Partial Public Class Form2
         Else
             Tstr = Tstr & ",0"
         End If
-        MyCommand = New OleDbCommand
         strSQL = "update qnbase set [q83]=? where [q0]=1"
         MyCommand = New OleDbCommand(strSQL, MyConnection)
         MyCommand.Parameters.AddWithValue("?", Tstr)
@@ -637,7 +619,6 @@ Partial Public Class Form2
         End If
         T86.Text = txt1
         '添加记录
-        MyCommand = New OleDbCommand
         Dim strSQL As String = "update qnbase set [q86]='" & T86.Text & "' where [q0]=1"
         MyCommand = New OleDbCommand(strSQL, MyConnection)
         MyCommand.ExecuteNonQuery()
@@ -663,7 +644,6 @@ Partial Public Class Form2
         End If
         T87.Text = txt1
         '添加记录
-        MyCommand = New OleDbCommand
         Dim strSQL As String = "update qnbase set [q87]='" & T87.Text & "' where [q0]=1"
         MyCommand = New OleDbCommand(strSQL, MyConnection)
         MyCommand.ExecuteNonQuery()
@@ -694,7 +674,6 @@ Partial Public Class Form2
         MyConnection.ConnectionString = DB_CnStr() '连接字符串
         MyConnection.Open() '打开数据库连接
         '添加记录
-        MyCommand = New OleDbCommand
         strSQL = "update qnbase set [q46]='" & tok & "' where [q0]=1"
         MyCommand = New OleDbCommand(strSQL, MyConnection)
         MyCommand.ExecuteNonQuery()
@@ -720,7 +699,6 @@ Partial Public Class Form2
         End If
         T47.Text = txt1
         '添加记录
-        MyCommand = New OleDbCommand
         Dim strSQL As String = "update qnbase set [q47]='" & T47.Text & "' where [q0]=1"
         MyCommand = New OleDbCommand(strSQL, MyConnection)
         MyCommand.ExecuteNonQuery()
@@ -747,7 +725,6 @@ Partial Public Class Form2
         End If
         T48.Text = txt1
         '添加记录
-        MyCommand = New OleDbCommand
         Dim strSQL As String = "update qnbase set [q48]='" & T48.Text & "' where [q0]=1"
         MyCommand = New OleDbCommand(strSQL, MyConnection)
         MyCommand.ExecuteNonQuery()
@@ -762,7 +739,6 @@ Partial Public Class Form2
         MyConnection.ConnectionString = DB_CnStr() '连接字符串
         MyConnection.Open() '打开数据库连接
         '添加记录
-        MyCommand = New OleDbCommand
         Dim strSQL As String = "update qnbase set [q49]=? where [q0]=1"
         MyCommand = New OleDbCommand(strSQL, MyConnection)
         MyCommand.Parameters.AddWithValue("?", T49.Text)

@@ -42,7 +42,7 @@ Partial Public Class Form2
         ' already normalised, leaves it alone and stops, at the cost of one more update.
         Me.T53.Text = Con
 
-        Dim OleCom = New OleDbCommand()
+        Dim OleCom As OleDbCommand
         ' The value goes in as a text literal, so q53 holds either digits or an empty string.
         Dim OleStr As String = "update qnbase set [q53]='" & Me.T53.Text & "' where [q0]=1"
         OleCom = New OleDbCommand(OleStr, bString)
@@ -73,7 +73,7 @@ Partial Public Class Form2
         End If
         Me.T54.Text = Con
 
-        Dim OleCom = New OleDbCommand()
+        Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q54]='" & Me.T54.Text & "' where [q0]=1"
         OleCom = New OleDbCommand(OleStr, bString)
         OleCom.ExecuteNonQuery()
@@ -102,7 +102,7 @@ Partial Public Class Form2
         End If
         Me.T55.Text = Con
 
-        Dim OleCom = New OleDbCommand()
+        Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q55]='" & Me.T55.Text & "' where [q0]=1"
         OleCom = New OleDbCommand(OleStr, bString)
         OleCom.ExecuteNonQuery()
@@ -131,7 +131,7 @@ Partial Public Class Form2
         End If
         Me.T56.Text = Con
 
-        Dim OleCom = New OleDbCommand()
+        Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q56]='" & Me.T56.Text & "' where [q0]=1"
         OleCom = New OleDbCommand(OleStr, bString)
         OleCom.ExecuteNonQuery()
@@ -150,7 +150,7 @@ Partial Public Class Form2
         bString.ConnectionString = DB_CnStr()
         bString.Open()
 
-        Dim OleCom = New OleDbCommand()
+        Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q52]='" & T52.Value & "' where [q0]=1"
         OleCom = New OleDbCommand(OleStr, bString)
         OleCom.ExecuteNonQuery()
@@ -168,7 +168,7 @@ Partial Public Class Form2
         bString.ConnectionString = DB_CnStr()
         bString.Open()
 
-        Dim OleCom = New OleDbCommand()
+        Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q91]='-1',[q92]='0' where [q0]=1"
         OleCom = New OleDbCommand(OleStr, bString)
         OleCom.ExecuteNonQuery()
@@ -186,7 +186,7 @@ Partial Public Class Form2
         bString.ConnectionString = DB_CnStr()
         bString.Open()
 
-        Dim OleCom = New OleDbCommand()
+        Dim OleCom As OleDbCommand
         ' OleDb binds ? placeholders by position, not by the name passed to AddWithValue. Any
         ' further placeholder needs its parameter added in the same order.
         Dim OleStr As String = "update qnbase set [q100]=? where [q0]=1"
@@ -231,7 +231,7 @@ Partial Public Class Form2
         If Me.FontDialog1.Font.Underline Then FontStr = FontStr & ",1" Else FontStr = FontStr & ",0"
         If Me.FontDialog1.Font.Strikeout Then FontStr = FontStr & ",1" Else FontStr = FontStr & ",0"
 
-        Dim OleCom = New OleDbCommand()
+        Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q103]=? where [q0]=1"
         OleCom = New OleDbCommand(OleStr, bString)
         OleCom.Parameters.AddWithValue("?", FontStr)
@@ -273,7 +273,7 @@ Partial Public Class Form2
         bString.ConnectionString = DB_CnStr()
         bString.Open()
 
-        Dim OleCom = New OleDbCommand()
+        Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q104]=? where [q0]=1"
         OleCom = New OleDbCommand(OleStr, bString)
         OleCom.Parameters.AddWithValue("?", Me.T104.Text)
@@ -330,7 +330,7 @@ Partial Public Class Form2
         bString.ConnectionString = DB_CnStr()
         bString.Open()
 
-        Dim OleCom = New OleDbCommand()
+        Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q119]='" & ChkString & "' where [q0]=1"
         OleCom = New OleDbCommand(OleStr, bString)
         OleCom.ExecuteNonQuery()
@@ -348,7 +348,7 @@ Partial Public Class Form2
         bString.ConnectionString = DB_CnStr()
         bString.Open()
 
-        Dim OleCom = New OleDbCommand()
+        Dim OleCom As OleDbCommand
         Dim OleStr As String = "update jiangxiang set [q42]='" & ChkString & "' where [q0]=" & JiangXiangID & ""
         OleCom = New OleDbCommand(OleStr, bString)
         OleCom.ExecuteNonQuery()
@@ -378,7 +378,7 @@ Partial Public Class Form2
         End If
         Me.TJ43.Text = Con
 
-        Dim OleCom = New OleDbCommand()
+        Dim OleCom As OleDbCommand
         Dim OleStr As String = "update jiangxiang set [q43]='" & Me.TJ43.Text & "' where [q0]=" & JiangXiangID & ""
         OleCom = New OleDbCommand(OleStr, bString)
         OleCom.ExecuteNonQuery()
@@ -407,7 +407,7 @@ Partial Public Class Form2
         End If
         Me.TJ44.Text = Con
 
-        Dim OleCom = New OleDbCommand()
+        Dim OleCom As OleDbCommand
         Dim OleStr As String = "update jiangxiang set [q44]='" & Me.TJ44.Text & "' where [q0]=" & JiangXiangID & ""
         OleCom = New OleDbCommand(OleStr, bString)
         OleCom.ExecuteNonQuery()
@@ -420,7 +420,7 @@ Partial Public Class Form2
         bString.ConnectionString = DB_CnStr()
         bString.Open()
 
-        Dim OleCom = New OleDbCommand()
+        Dim OleCom As OleDbCommand
         Dim OleStr As String = "update jiangxiang set [q45]=? where [q0]=" & JiangXiangID & ""
         OleCom = New OleDbCommand(OleStr, bString)
         OleCom.Parameters.AddWithValue("?", Me.TJ45.Text)
@@ -445,7 +445,7 @@ Partial Public Class Form2
         bString.ConnectionString = DB_CnStr()
         bString.Open()
 
-        Dim OleCom = New OleDbCommand()
+        Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q105]='" & ChkString & "' where [q0]=1"
         OleCom = New OleDbCommand(OleStr, bString)
         OleCom.ExecuteNonQuery()
@@ -458,7 +458,7 @@ Partial Public Class Form2
         bString.ConnectionString = DB_CnStr()
         bString.Open()
 
-        Dim OleCom = New OleDbCommand()
+        Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q106]=? where [q0]=1"
         OleCom = New OleDbCommand(OleStr, bString)
         OleCom.Parameters.AddWithValue("?", Me.T106.Text)
@@ -507,7 +507,7 @@ Partial Public Class Form2
         bString.ConnectionString = DB_CnStr()
         bString.Open()
 
-        Dim OleCom = New OleDbCommand()
+        Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q107]=? where [q0]=1"
         OleCom = New OleDbCommand(OleStr, bString)
         OleCom.Parameters.AddWithValue("?", Me.T107.Text)
@@ -521,7 +521,7 @@ Partial Public Class Form2
         bString.ConnectionString = DB_CnStr()
         bString.Open()
 
-        Dim OleCom = New OleDbCommand()
+        Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q108]=? where [q0]=1"
         OleCom = New OleDbCommand(OleStr, bString)
         OleCom.Parameters.AddWithValue("?", Me.T108.Text)
@@ -559,7 +559,7 @@ Partial Public Class Form2
         bString.ConnectionString = DB_CnStr()
         bString.Open()
 
-        Dim OleCom = New OleDbCommand()
+        Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q109]=? where [q0]=1"
         OleCom = New OleDbCommand(OleStr, bString)
         OleCom.Parameters.AddWithValue("?", Me.T109.Text)
@@ -573,7 +573,7 @@ Partial Public Class Form2
         bString.ConnectionString = DB_CnStr()
         bString.Open()
 
-        Dim OleCom = New OleDbCommand()
+        Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q113]=? where [q0]=1"
         OleCom = New OleDbCommand(OleStr, bString)
         OleCom.Parameters.AddWithValue("?", Me.T113.Text)
@@ -603,7 +603,7 @@ Partial Public Class Form2
         End If
         Me.T111.Text = Con
 
-        Dim OleCom = New OleDbCommand()
+        Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q111]='" & Me.T111.Text & "' where [q0]=1"
         OleCom = New OleDbCommand(OleStr, bString)
         OleCom.ExecuteNonQuery()
@@ -632,7 +632,7 @@ Partial Public Class Form2
         End If
         Me.T112.Text = Con
 
-        Dim OleCom = New OleDbCommand()
+        Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q112]='" & Me.T112.Text & "' where [q0]=1"
         OleCom = New OleDbCommand(OleStr, bString)
         OleCom.ExecuteNonQuery()
@@ -661,7 +661,7 @@ Partial Public Class Form2
         End If
         Me.T115.Text = Con
 
-        Dim OleCom = New OleDbCommand()
+        Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q115]='" & Me.T115.Text & "' where [q0]=1"
         OleCom = New OleDbCommand(OleStr, bString)
         OleCom.ExecuteNonQuery()
@@ -690,7 +690,7 @@ Partial Public Class Form2
         End If
         Me.T116.Text = Con
 
-        Dim OleCom = New OleDbCommand()
+        Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q116]='" & Me.T116.Text & "' where [q0]=1"
         OleCom = New OleDbCommand(OleStr, bString)
         OleCom.ExecuteNonQuery()

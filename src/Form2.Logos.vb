@@ -39,7 +39,6 @@ Partial Public Class Form2
         If FontDialog1.Font.Underline = True Then BaseStr &= ",1" Else BaseStr &= ",0"
         If FontDialog1.Font.Strikeout = True Then BaseStr &= ",1" Else BaseStr &= ",0"
 
-        cmd = New OleDbCommand
         Dim StrTmp As String
         StrTmp = "update qnbase set [q110]=? where [q0]=1"
         cmd = New OleDbCommand(StrTmp, cn)
@@ -76,7 +75,6 @@ Partial Public Class Form2
         If FontDialog1.Font.Underline = True Then BaseStr &= ",1" Else BaseStr &= ",0"
         If FontDialog1.Font.Strikeout = True Then BaseStr &= ",1" Else BaseStr &= ",0"
 
-        cmd = New OleDbCommand
         Dim StrTmp As String
         StrTmp = "update qnbase set [q114]=? where [q0]=1"
         cmd = New OleDbCommand(StrTmp, cn)
@@ -102,7 +100,6 @@ Partial Public Class Form2
         cn = New OleDbConnection
         cn.ConnectionString = DB_CnStr()
         cn.Open()
-        cmd = New OleDbCommand
         StrTmp = "update qnbase set [q117]='" & BaseStr & "' where [q0]=1"
         cmd = New OleDbCommand(StrTmp, cn)
         cmd.ExecuteNonQuery()
@@ -118,7 +115,6 @@ Partial Public Class Form2
         cn = New OleDbConnection
         cn.ConnectionString = DB_CnStr()
         cn.Open()
-        cmd = New OleDbCommand
         StrTmp = "update qnbase set [q118]='" & BaseStr & "' where [q0]=1"
         cmd = New OleDbCommand(StrTmp, cn)
         cmd.ExecuteNonQuery()
@@ -138,7 +134,6 @@ Partial Public Class Form2
         cn = New OleDbConnection
         cn.ConnectionString = DB_CnStr()
         cn.Open()
-        cmd = New OleDbCommand
         ' Writes to the jiangxiang row whose q0 equals JiangXiangID, so that field must hold the
         ' current prize's id before the selection changes. Being an Integer, it can only add
         ' digits and a minus sign to the SQL.
@@ -158,7 +153,6 @@ Partial Public Class Form2
         cn = New OleDbConnection
         cn.ConnectionString = DB_CnStr()
         cn.Open()
-        cmd = New OleDbCommand
         StrTmp = "update qnbase set [q93]='" & BaseStr & "' where [q0]=1"
         cmd = New OleDbCommand(StrTmp, cn)
         cmd.ExecuteNonQuery()
@@ -174,7 +168,6 @@ Partial Public Class Form2
         cn = New OleDbConnection
         cn.ConnectionString = DB_CnStr()
         cn.Open()
-        cmd = New OleDbCommand
         StrTmp = "update qnbase set [q94]='" & BaseStr & "' where [q0]=1"
         cmd = New OleDbCommand(StrTmp, cn)
         cmd.ExecuteNonQuery()
@@ -191,7 +184,6 @@ Partial Public Class Form2
         cn = New OleDbConnection
         cn.ConnectionString = DB_CnStr()
         cn.Open()
-        cmd = New OleDbCommand
         StrTmp = "update qnbase set [q121]='" & BaseStr & "' where [q0]=1"
         cmd = New OleDbCommand(StrTmp, cn)
         cmd.ExecuteNonQuery()
@@ -206,7 +198,6 @@ Partial Public Class Form2
         Dim cmd As OleDbCommand
         cn.ConnectionString = DB_CnStr()
         cn.Open()
-        cmd = New OleDbCommand
         Dim StrTmp As String
         StrTmp = "update qnbase set [q122]=? where [q0]=1"
         cmd = New OleDbCommand(StrTmp, cn)
@@ -284,7 +275,6 @@ Partial Public Class Form2
         ' already-normalised text, which stays the same, so the recursion stops after one level
         ' and the value is written twice.
         T123.Text = BaseStr
-        cmd = New OleDbCommand
         Dim StrTmp As String
         StrTmp = "update qnbase set [q123]=? where [q0]=1"
         cmd = New OleDbCommand(StrTmp, cn)
@@ -310,7 +300,6 @@ Partial Public Class Form2
             End If
         End If
         T124.Text = BaseStr
-        cmd = New OleDbCommand
         Dim StrTmp As String
         StrTmp = "update qnbase set [q124]=? where [q0]=1"
         cmd = New OleDbCommand(StrTmp, cn)
@@ -336,7 +325,6 @@ Partial Public Class Form2
             End If
         End If
         T125.Text = BaseStr
-        cmd = New OleDbCommand
         Dim StrTmp As String
         StrTmp = "update qnbase set [q125]=? where [q0]=1"
         cmd = New OleDbCommand(StrTmp, cn)
@@ -362,7 +350,6 @@ Partial Public Class Form2
             End If
         End If
         T126.Text = BaseStr
-        cmd = New OleDbCommand
         Dim StrTmp As String
         StrTmp = "update qnbase set [q126]=? where [q0]=1"
         cmd = New OleDbCommand(StrTmp, cn)
@@ -380,7 +367,6 @@ Partial Public Class Form2
         cn = New OleDbConnection
         cn.ConnectionString = DB_CnStr()
         cn.Open()
-        cmd = New OleDbCommand
         StrTmp = "update qnbase set [q127]='" & BaseStr & "' where [q0]=1"
         cmd = New OleDbCommand(StrTmp, cn)
         cmd.ExecuteNonQuery()
@@ -392,7 +378,6 @@ Partial Public Class Form2
         Dim cmd As OleDbCommand
         cn.ConnectionString = DB_CnStr()
         cn.Open()
-        cmd = New OleDbCommand
         Dim StrTmp As String
         StrTmp = "update qnbase set [q128]=? where [q0]=1"
         cmd = New OleDbCommand(StrTmp, cn)
@@ -443,7 +428,6 @@ Partial Public Class Form2
             End If
         End If
         T129.Text = BaseStr
-        cmd = New OleDbCommand
         Dim StrTmp As String
         StrTmp = "update qnbase set [q129]=? where [q0]=1"
         cmd = New OleDbCommand(StrTmp, cn)
@@ -469,7 +453,6 @@ Partial Public Class Form2
             End If
         End If
         T130.Text = BaseStr
-        cmd = New OleDbCommand
         Dim StrTmp As String
         StrTmp = "update qnbase set [q130]=? where [q0]=1"
         cmd = New OleDbCommand(StrTmp, cn)
@@ -495,7 +478,6 @@ Partial Public Class Form2
             End If
         End If
         T131.Text = BaseStr
-        cmd = New OleDbCommand
         Dim StrTmp As String
         StrTmp = "update qnbase set [q131]=? where [q0]=1"
         cmd = New OleDbCommand(StrTmp, cn)
@@ -521,7 +503,6 @@ Partial Public Class Form2
             End If
         End If
         T132.Text = BaseStr
-        cmd = New OleDbCommand
         Dim StrTmp As String
         StrTmp = "update qnbase set [q132]=? where [q0]=1"
         cmd = New OleDbCommand(StrTmp, cn)
@@ -539,7 +520,6 @@ Partial Public Class Form2
         cn = New OleDbConnection
         cn.ConnectionString = DB_CnStr()
         cn.Open()
-        cmd = New OleDbCommand
         StrTmp = "update qnbase set [q133]='" & BaseStr & "' where [q0]=1"
         cmd = New OleDbCommand(StrTmp, cn)
         cmd.ExecuteNonQuery()
@@ -551,7 +531,6 @@ Partial Public Class Form2
         Dim cmd As OleDbCommand
         cn.ConnectionString = DB_CnStr()
         cn.Open()
-        cmd = New OleDbCommand
         Dim StrTmp As String
         StrTmp = "update qnbase set [q134]=? where [q0]=1"
         cmd = New OleDbCommand(StrTmp, cn)
@@ -602,7 +581,6 @@ Partial Public Class Form2
             End If
         End If
         T135.Text = BaseStr
-        cmd = New OleDbCommand
         Dim StrTmp As String
         StrTmp = "update qnbase set [q135]=? where [q0]=1"
         cmd = New OleDbCommand(StrTmp, cn)
@@ -628,7 +606,6 @@ Partial Public Class Form2
             End If
         End If
         T136.Text = BaseStr
-        cmd = New OleDbCommand
         Dim StrTmp As String
         StrTmp = "update qnbase set [q136]=? where [q0]=1"
         cmd = New OleDbCommand(StrTmp, cn)
@@ -654,7 +631,6 @@ Partial Public Class Form2
             End If
         End If
         T137.Text = BaseStr
-        cmd = New OleDbCommand
         Dim StrTmp As String
         StrTmp = "update qnbase set [q137]=? where [q0]=1"
         cmd = New OleDbCommand(StrTmp, cn)

@@ -62,7 +62,7 @@ Partial Public Class Form2
         Dim mycn As New OleDbConnection
         mycn.ConnectionString = DB_CnStr()
         mycn.Open()
-        Dim mycmd As New OleDbCommand
+        Dim mycmd As OleDbCommand
         Dim mycmdstr As String
         mycmdstr = "update jiangxiang set [q8]=" & SXid & " where [q0]=" & id & ""
         mycmd = New OleDbCommand(mycmdstr, mycn)
@@ -461,7 +461,7 @@ Partial Public Class Form2
                     Dim mycn As New OleDbConnection
                     mycn.ConnectionString = DB_CnStr()
                     mycn.Open()
-                    Dim mycmd As New OleDbCommand
+                    Dim mycmd As OleDbCommand
                     Dim mycmdstr As String
                     ' The row to delete is found through JiangXiangArr, which must still match the
                     ' list order at this point.
@@ -486,7 +486,7 @@ Partial Public Class Form2
         Dim mycn As New OleDbConnection
         mycn.ConnectionString = DB_CnStr()
         mycn.Open()
-        Dim mycmd As New OleDbCommand
+        Dim mycmd As OleDbCommand
         Dim mycmdstr As String
         ' Q8 is set to the current count, which places the new row after all rows that ShowJX
         ' numbered 0 to Count - 1. Q12 and Q42 are stored as "0", so both check boxes show as
@@ -531,7 +531,6 @@ Partial Public Class Form2
         mycn = New OleDbConnection
         mycn.ConnectionString = DB_CnStr()
         mycn.Open()
-        mycmd = New OleDbCommand()
         mycmdstr = "update jiangxiang set [q12]='" & tempstr & "' where [q0]=" & JiangXiangID & ""
         mycmd = New OleDbCommand(mycmdstr, mycn)
         mycmd.ExecuteNonQuery()

@@ -22,7 +22,7 @@ Partial Public Class Form2
         Dim cn As New OleDbConnection
         cn.ConnectionString = DB_CnStr()
         cn.Open()
-        Dim cmd As New OleDbCommand
+        Dim cmd As OleDbCommand
         Dim sq As String
         sq = "update jiangxiang set [q1]=? where [q0]=?"
         cmd = New OleDbCommand(sq, cn)
@@ -101,7 +101,7 @@ Partial Public Class Form2
             zt = zt & ",0"
         End If
 
-        Dim cmd As New OleDbCommand
+        Dim cmd As OleDbCommand
         sq = "update jiangxiang set [q13]=? where [q0]=?"
         cmd = New OleDbCommand(sq, cn)
         cmd.Parameters.AddWithValue("?", zt)
@@ -135,7 +135,7 @@ Partial Public Class Form2
         ' Writing back a changed text raises TextChanged again. That pass already sees an integer
         ' and sets the same text, so it ends after one extra save.
         TJ14.Text = sr
-        Dim cmd As New OleDbCommand
+        Dim cmd As OleDbCommand
         Dim sq As String
         sq = "update jiangxiang set [q14]=? where [q0]=?"
         cmd = New OleDbCommand(sq, cn)
@@ -165,7 +165,7 @@ Partial Public Class Form2
             End If
         End If
         TJ15.Text = sr
-        Dim cmd As New OleDbCommand
+        Dim cmd As OleDbCommand
         Dim sq As String
         sq = "update jiangxiang set [q15]=? where [q0]=?"
         cmd = New OleDbCommand(sq, cn)
@@ -192,7 +192,7 @@ Partial Public Class Form2
             End If
         End If
         TJ16.Text = sr
-        Dim cmd As New OleDbCommand
+        Dim cmd As OleDbCommand
         Dim sq As String
         sq = "update jiangxiang set [q16]=? where [q0]=?"
         cmd = New OleDbCommand(sq, cn)
@@ -219,7 +219,7 @@ Partial Public Class Form2
             End If
         End If
         TJ17.Text = sr
-        Dim cmd As New OleDbCommand
+        Dim cmd As OleDbCommand
         Dim sq As String
         sq = "update jiangxiang set [q17]=? where [q0]=?"
         cmd = New OleDbCommand(sq, cn)
@@ -248,7 +248,7 @@ Partial Public Class Form2
         Dim cn As New OleDbConnection
         cn.ConnectionString = DB_CnStr()
         cn.Open()
-        Dim cmd As New OleDbCommand
+        Dim cmd As OleDbCommand
         Dim sq As String
         sq = "update jiangxiang set [q18]=? where [q0]=?"
         cmd = New OleDbCommand(sq, cn)
@@ -279,7 +279,7 @@ Partial Public Class Form2
         Dim cn As New OleDbConnection
         cn.ConnectionString = DB_CnStr()
         cn.Open()
-        Dim cmd As New OleDbCommand
+        Dim cmd As OleDbCommand
         Dim sq As String
         sq = "update jiangxiang set [q19]=? where [q0]=?"
         cmd = New OleDbCommand(sq, cn)
@@ -294,7 +294,7 @@ Partial Public Class Form2
         Dim cn As New OleDbConnection
         cn.ConnectionString = DB_CnStr()
         cn.Open()
-        Dim cmd As New OleDbCommand
+        Dim cmd As OleDbCommand
         Dim sq As String
         sq = "update jiangxiang set [q20]=? where [q0]=?"
         cmd = New OleDbCommand(sq, cn)
@@ -356,7 +356,7 @@ Partial Public Class Form2
             zt = zt & ",0"
         End If
 
-        Dim cmd As New OleDbCommand
+        Dim cmd As OleDbCommand
         sq = "update jiangxiang set [q21]=? where [q0]=?"
         cmd = New OleDbCommand(sq, cn)
         cmd.Parameters.AddWithValue("?", zt)
@@ -385,7 +385,7 @@ Partial Public Class Form2
             End If
         End If
         TJ22.Text = sr
-        Dim cmd As New OleDbCommand
+        Dim cmd As OleDbCommand
         Dim sq As String
         sq = "update jiangxiang set [q22]=? where [q0]=?"
         cmd = New OleDbCommand(sq, cn)
@@ -413,7 +413,7 @@ Partial Public Class Form2
             End If
         End If
         TJ23.Text = sr
-        Dim cmd As New OleDbCommand
+        Dim cmd As OleDbCommand
         Dim sq As String
         sq = "update jiangxiang set [q23]=? where [q0]=?"
         cmd = New OleDbCommand(sq, cn)
@@ -439,7 +439,7 @@ Partial Public Class Form2
         Dim cn As New OleDbConnection
         cn.ConnectionString = DB_CnStr()
         cn.Open()
-        Dim cmd As New OleDbCommand
+        Dim cmd As OleDbCommand
         sq = "update jiangxiang set [q24]=? where [q0]=?"
         cmd = New OleDbCommand(sq, cn)
         cmd.Parameters.AddWithValue("?", bt)
@@ -456,7 +456,7 @@ Partial Public Class Form2
         Dim cn As New OleDbConnection
         cn.ConnectionString = DB_CnStr()
         cn.Open()
-        Dim cmd As New OleDbCommand
+        Dim cmd As OleDbCommand
         Dim sq As String
         sq = "update jiangxiang set [q25]=? where [q0]=?"
         cmd = New OleDbCommand(sq, cn)
@@ -518,7 +518,7 @@ Partial Public Class Form2
             zt = zt & ",0"
         End If
 
-        Dim cmd As New OleDbCommand
+        Dim cmd As OleDbCommand
         sq = "update jiangxiang set [q26]=? where [q0]=?"
         cmd = New OleDbCommand(sq, cn)
         cmd.Parameters.AddWithValue("?", zt)
@@ -544,7 +544,7 @@ Partial Public Class Form2
             End If
         End If
         TJ27.Text = sr
-        Dim cmd As New OleDbCommand
+        Dim cmd As OleDbCommand
         Dim sq As String
         sq = "update jiangxiang set [q27]=? where [q0]=?"
         cmd = New OleDbCommand(sq, cn)
@@ -580,7 +580,7 @@ Partial Public Class Form2
             End If
         End If
         TJ28.Text = sr
-        Dim cmd As New OleDbCommand
+        Dim cmd As OleDbCommand
         Dim sq As String
         sq = "update jiangxiang set [q28]=? where [q0]=?"
         cmd = New OleDbCommand(sq, cn)
@@ -606,7 +606,7 @@ Partial Public Class Form2
         Dim cn As New OleDbConnection
         cn.ConnectionString = DB_CnStr()
         cn.Open()
-        Dim cmd As New OleDbCommand
+        Dim cmd As OleDbCommand
         sq = "update jiangxiang set [q36]=? where [q0]=?"
         cmd = New OleDbCommand(sq, cn)
         cmd.Parameters.AddWithValue("?", bt)
@@ -623,7 +623,7 @@ Partial Public Class Form2
         Dim cn As New OleDbConnection
         cn.ConnectionString = DB_CnStr()
         cn.Open()
-        Dim cmd As New OleDbCommand
+        Dim cmd As OleDbCommand
         Dim sq As String
         sq = "update jiangxiang set [q37]=? where [q0]=?"
         cmd = New OleDbCommand(sq, cn)
@@ -691,7 +691,7 @@ Partial Public Class Form2
             End If
         End If
         TJ38.Text = sr
-        Dim cmd As New OleDbCommand
+        Dim cmd As OleDbCommand
         Dim sq As String
         sq = "update jiangxiang set [q38]=? where [q0]=?"
         cmd = New OleDbCommand(sq, cn)

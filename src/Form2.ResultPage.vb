@@ -48,7 +48,7 @@ Partial Public Class Form2
         Dim DBCn As OleDb.OleDbConnection = New OleDb.OleDbConnection
         DBCn.ConnectionString = DB_CnStr()
         DBCn.Open()
-        Dim DBQy As OleDb.OleDbCommand = New OleDb.OleDbCommand
+        Dim DBQy As OleDb.OleDbCommand
         Dim SqlStr As String = "update qnbase set [q98]=? where [q0]=1"
         DBQy = New OleDb.OleDbCommand(SqlStr, DBCn)
         ' OleDb binds ? placeholders by position, not by name, so "@q98" plays no part in
@@ -66,7 +66,7 @@ Partial Public Class Form2
         Dim DBCn As OleDb.OleDbConnection = New OleDb.OleDbConnection
         DBCn.ConnectionString = DB_CnStr()
         DBCn.Open()
-        Dim DBQy As OleDb.OleDbCommand = New OleDb.OleDbCommand
+        Dim DBQy As OleDb.OleDbCommand
         Dim SqlStr As String = "update qnbase set [q45]=? where [q0]=1"
         DBQy = New OleDb.OleDbCommand(SqlStr, DBCn)
         DBQy.Parameters.AddWithValue("@q45", T45.Text)
@@ -126,7 +126,7 @@ Partial Public Class Form2
             f = f & ",0"
         End If
 
-        Dim DBQy As OleDb.OleDbCommand = New OleDb.OleDbCommand
+        Dim DBQy As OleDb.OleDbCommand
         Dim SqlStr As String = "update qnbase set [q32]=? where [q0]=1"
         DBQy = New OleDb.OleDbCommand(SqlStr, DBCn)
         DBQy.Parameters.AddWithValue("@q32", f)
@@ -155,7 +155,7 @@ Partial Public Class Form2
         ' the repeat. The caret returns to the start when the text is replaced.
         T33.Text = a
 
-        Dim DBQy As OleDb.OleDbCommand = New OleDb.OleDbCommand
+        Dim DBQy As OleDb.OleDbCommand
         ' At this point T33.Text is empty or an integer such as "-12", and it is written as a
         ' quoted string.
         Dim SqlStr As String = "update qnbase set [q33]='" & T33.Text & "' where [q0]=1"
@@ -182,7 +182,7 @@ Partial Public Class Form2
         End If
         T27.Text = a
 
-        Dim DBQy As OleDb.OleDbCommand = New OleDb.OleDbCommand
+        Dim DBQy As OleDb.OleDbCommand
         Dim SqlStr As String = "update qnbase set [q27]='" & T27.Text & "' where [q0]=1"
         DBQy = New OleDb.OleDbCommand(SqlStr, DBCn)
         DBQy.ExecuteNonQuery()
@@ -197,7 +197,7 @@ Partial Public Class Form2
         Dim DBCn As OleDb.OleDbConnection = New OleDb.OleDbConnection
         DBCn.ConnectionString = DB_CnStr()
         DBCn.Open()
-        Dim DBQy As OleDb.OleDbCommand = New OleDb.OleDbCommand
+        Dim DBQy As OleDb.OleDbCommand
         Dim SqlStr As String = "update qnbase set [q50]=? where [q0]=1"
         DBQy = New OleDb.OleDbCommand(SqlStr, DBCn)
         DBQy.Parameters.AddWithValue("@q50", T50.Text)
@@ -248,7 +248,7 @@ Partial Public Class Form2
             f = f & ",0"
         End If
 
-        Dim DBQy As OleDb.OleDbCommand = New OleDb.OleDbCommand
+        Dim DBQy As OleDb.OleDbCommand
         Dim SqlStr As String = "update qnbase set [q51]=? where [q0]=1"
         DBQy = New OleDb.OleDbCommand(SqlStr, DBCn)
         DBQy.Parameters.AddWithValue("@q51", f)
@@ -274,7 +274,7 @@ Partial Public Class Form2
         End If
         T70.Text = a
 
-        Dim DBQy As OleDb.OleDbCommand = New OleDb.OleDbCommand
+        Dim DBQy As OleDb.OleDbCommand
         Dim SqlStr As String = "update qnbase set [q70]='" & T70.Text & "' where [q0]=1"
         DBQy = New OleDb.OleDbCommand(SqlStr, DBCn)
         DBQy.ExecuteNonQuery()
@@ -299,7 +299,7 @@ Partial Public Class Form2
         End If
         T71.Text = a
 
-        Dim DBQy As OleDb.OleDbCommand = New OleDb.OleDbCommand
+        Dim DBQy As OleDb.OleDbCommand
         Dim SqlStr As String = "update qnbase set [q71]='" & T71.Text & "' where [q0]=1"
         DBQy = New OleDb.OleDbCommand(SqlStr, DBCn)
         DBQy.ExecuteNonQuery()
@@ -314,7 +314,7 @@ Partial Public Class Form2
         Dim DBCn As OleDb.OleDbConnection = New OleDb.OleDbConnection
         DBCn.ConnectionString = DB_CnStr()
         DBCn.Open()
-        Dim DBQy As OleDb.OleDbCommand = New OleDb.OleDbCommand
+        Dim DBQy As OleDb.OleDbCommand
         Dim SqlStr As String = "update qnbase set [q67]=? where [q0]=1"
         DBQy = New OleDb.OleDbCommand(SqlStr, DBCn)
         DBQy.Parameters.AddWithValue("@q67", T67.Text)
@@ -365,7 +365,7 @@ Partial Public Class Form2
             f = f & ",0"
         End If
 
-        Dim DBQy As OleDb.OleDbCommand = New OleDb.OleDbCommand
+        Dim DBQy As OleDb.OleDbCommand
         Dim SqlStr As String = "update qnbase set [q72]=? where [q0]=1"
         DBQy = New OleDb.OleDbCommand(SqlStr, DBCn)
         DBQy.Parameters.AddWithValue("@q72", f)
@@ -391,7 +391,7 @@ Partial Public Class Form2
         End If
         T68.Text = a
 
-        Dim DBQy As OleDb.OleDbCommand = New OleDb.OleDbCommand
+        Dim DBQy As OleDb.OleDbCommand
         Dim SqlStr As String = "update qnbase set [q68]='" & T68.Text & "' where [q0]=1"
         DBQy = New OleDb.OleDbCommand(SqlStr, DBCn)
         DBQy.ExecuteNonQuery()
@@ -416,7 +416,7 @@ Partial Public Class Form2
         End If
         T69.Text = a
 
-        Dim DBQy As OleDb.OleDbCommand = New OleDb.OleDbCommand
+        Dim DBQy As OleDb.OleDbCommand
         Dim SqlStr As String = "update qnbase set [q69]='" & T69.Text & "' where [q0]=1"
         DBQy = New OleDb.OleDbCommand(SqlStr, DBCn)
         DBQy.ExecuteNonQuery()
@@ -431,7 +431,7 @@ Partial Public Class Form2
         Dim DBCn As OleDb.OleDbConnection = New OleDb.OleDbConnection
         DBCn.ConnectionString = DB_CnStr()
         DBCn.Open()
-        Dim DBQy As OleDb.OleDbCommand = New OleDb.OleDbCommand
+        Dim DBQy As OleDb.OleDbCommand
         Dim SqlStr As String = "update qnbase set [q9]=? where [q0]=1"
         DBQy = New OleDb.OleDbCommand(SqlStr, DBCn)
         DBQy.Parameters.AddWithValue("@q9", T9.Text)
@@ -482,7 +482,7 @@ Partial Public Class Form2
             f = f & ",0"
         End If
 
-        Dim DBQy As OleDb.OleDbCommand = New OleDb.OleDbCommand
+        Dim DBQy As OleDb.OleDbCommand
         Dim SqlStr As String = "update qnbase set [q10]=? where [q0]=1"
         DBQy = New OleDb.OleDbCommand(SqlStr, DBCn)
         DBQy.Parameters.AddWithValue("@q10", f)
@@ -507,7 +507,7 @@ Partial Public Class Form2
             a = CInt(a)
         End If
         T11.Text = a
-        Dim DBQy As OleDb.OleDbCommand = New OleDb.OleDbCommand
+        Dim DBQy As OleDb.OleDbCommand
         Dim SqlStr As String = "update qnbase set [q11]='" & T11.Text & "' where [q0]=1"
         DBQy = New OleDb.OleDbCommand(SqlStr, DBCn)
         DBQy.ExecuteNonQuery()
@@ -531,7 +531,7 @@ Partial Public Class Form2
             a = CInt(a)
         End If
         T12.Text = a
-        Dim DBQy As OleDb.OleDbCommand = New OleDb.OleDbCommand
+        Dim DBQy As OleDb.OleDbCommand
         Dim SqlStr As String = "update qnbase set [q12]='" & T12.Text & "' where [q0]=1"
         DBQy = New OleDb.OleDbCommand(SqlStr, DBCn)
         DBQy.ExecuteNonQuery()
@@ -551,7 +551,7 @@ Partial Public Class Form2
         DBCn = New OleDb.OleDbConnection
         DBCn.ConnectionString = DB_CnStr()
         DBCn.Open()
-        Dim DBQy As OleDb.OleDbCommand = New OleDb.OleDbCommand
+        Dim DBQy As OleDb.OleDbCommand
         SqlStr = "update qnbase set [q63]='" & StateA & "' where [q0]=1"
         DBQy = New OleDb.OleDbCommand(SqlStr, DBCn)
         DBQy.ExecuteNonQuery()
@@ -601,7 +601,7 @@ Partial Public Class Form2
             f = f & ",0"
         End If
 
-        Dim DBQy As OleDb.OleDbCommand = New OleDb.OleDbCommand
+        Dim DBQy As OleDb.OleDbCommand
         Dim SqlStr As String = "update qnbase set [q64]=? where [q0]=1"
         DBQy = New OleDb.OleDbCommand(SqlStr, DBCn)
         DBQy.Parameters.AddWithValue("@q64", f)
@@ -626,7 +626,7 @@ Partial Public Class Form2
             a = CInt(a)
         End If
         T65.Text = a
-        Dim DBQy As OleDb.OleDbCommand = New OleDb.OleDbCommand
+        Dim DBQy As OleDb.OleDbCommand
         Dim SqlStr As String = "update qnbase set [q65]='" & T65.Text & "' where [q0]=1"
         DBQy = New OleDb.OleDbCommand(SqlStr, DBCn)
         DBQy.ExecuteNonQuery()
@@ -650,7 +650,7 @@ Partial Public Class Form2
             a = CInt(a)
         End If
         T66.Text = a
-        Dim DBQy As OleDb.OleDbCommand = New OleDb.OleDbCommand
+        Dim DBQy As OleDb.OleDbCommand
         Dim SqlStr As String = "update qnbase set [q66]='" & T66.Text & "' where [q0]=1"
         DBQy = New OleDb.OleDbCommand(SqlStr, DBCn)
         DBQy.ExecuteNonQuery()

@@ -32,7 +32,6 @@ Partial Public Class Form2
         ' second time.
         T138.Text = v1
 
-        temp_cmd = New OleDbCommand
         ' Every setting lives in the one qnbase row whose q0 is 1. If that row is missing, the
         ' update matches nothing and the change is lost without an error.
         Dim myStr As String = "update qnbase set [q138]='" & T138.Text & "' where [q0]=1"
@@ -67,7 +66,6 @@ Partial Public Class Form2
         temp_conn.Open()
 
 
-        temp_cmd = New OleDbCommand
         Dim myStr As String = "update qnbase set [q141]='" & v2 & "' where [q0]=1"
         temp_cmd = New OleDbCommand(myStr, temp_conn)
         temp_cmd.ExecuteNonQuery()
@@ -94,7 +92,6 @@ Partial Public Class Form2
         temp_conn.ConnectionString = DB_CnStr()
         temp_conn.Open()
 
-        temp_cmd = New OleDbCommand
         Dim myStr As String = "update qnbase set [q142]='" & v2 & "' where [q0]=1"
         temp_cmd = New OleDbCommand(myStr, temp_conn)
         temp_cmd.ExecuteNonQuery()
@@ -117,7 +114,6 @@ Partial Public Class Form2
         temp_conn.ConnectionString = DB_CnStr()
         temp_conn.Open()
 
-        temp_cmd = New OleDbCommand
         Dim myStr As String = "update qnbase set [q143]='" & v2 & "' where [q0]=1"
         temp_cmd = New OleDbCommand(myStr, temp_conn)
         temp_cmd.ExecuteNonQuery()
@@ -132,7 +128,6 @@ Partial Public Class Form2
         temp_conn.ConnectionString = DB_CnStr()
         temp_conn.Open()
 
-        temp_cmd = New OleDbCommand
         Dim myStr As String = "update qnbase set [q144]=? where [q0]=1"
         temp_cmd = New OleDbCommand(myStr, temp_conn)
         ' OleDb binds parameters by position, not by name, so this single value fills the one ?
@@ -150,7 +145,6 @@ Partial Public Class Form2
         temp_conn.ConnectionString = DB_CnStr()
         temp_conn.Open()
 
-        temp_cmd = New OleDbCommand
         ' The Decimal is turned into text with the current culture, so on some systems 1.5 is
         ' written as "1,5". It is saved as a quoted string.
         Dim myStr As String = "update qnbase set [q145]='" & T145.Value & "' where [q0]=1"
@@ -173,7 +167,6 @@ Partial Public Class Form2
         temp_conn.ConnectionString = DB_CnStr()
         temp_conn.Open()
 
-        temp_cmd = New OleDbCommand
         Dim myStr As String = "update qnbase set [q146]='" & v2 & "' where [q0]=1"
         temp_cmd = New OleDbCommand(myStr, temp_conn)
         temp_cmd.ExecuteNonQuery()
@@ -194,7 +187,6 @@ Partial Public Class Form2
         temp_conn.ConnectionString = DB_CnStr()
         temp_conn.Open()
 
-        temp_cmd = New OleDbCommand
         Dim myStr As String = "update qnbase set [q147]='" & v2 & "' where [q0]=1"
         temp_cmd = New OleDbCommand(myStr, temp_conn)
         temp_cmd.ExecuteNonQuery()
@@ -215,7 +207,6 @@ Partial Public Class Form2
         temp_conn.ConnectionString = DB_CnStr()
         temp_conn.Open()
 
-        temp_cmd = New OleDbCommand
         Dim myStr As String = "update qnbase set [q148]='" & v2 & "' where [q0]=1"
         temp_cmd = New OleDbCommand(myStr, temp_conn)
         temp_cmd.ExecuteNonQuery()
@@ -236,7 +227,6 @@ Partial Public Class Form2
         temp_conn.ConnectionString = DB_CnStr()
         temp_conn.Open()
 
-        temp_cmd = New OleDbCommand
         Dim myStr As String = "update qnbase set [q149]='" & v2 & "' where [q0]=1"
         temp_cmd = New OleDbCommand(myStr, temp_conn)
         temp_cmd.ExecuteNonQuery()
@@ -257,7 +247,6 @@ Partial Public Class Form2
         temp_conn.ConnectionString = DB_CnStr()
         temp_conn.Open()
 
-        temp_cmd = New OleDbCommand
         Dim myStr As String = "update qnbase set [q150]='" & v2 & "' where [q0]=1"
         temp_cmd = New OleDbCommand(myStr, temp_conn)
         temp_cmd.ExecuteNonQuery()
@@ -278,7 +267,6 @@ Partial Public Class Form2
         temp_conn.ConnectionString = DB_CnStr()
         temp_conn.Open()
 
-        temp_cmd = New OleDbCommand
         Dim myStr As String = "update qnbase set [q151]='" & v2 & "' where [q0]=1"
         temp_cmd = New OleDbCommand(myStr, temp_conn)
         temp_cmd.ExecuteNonQuery()
@@ -299,7 +287,6 @@ Partial Public Class Form2
         temp_conn.ConnectionString = DB_CnStr()
         temp_conn.Open()
 
-        temp_cmd = New OleDbCommand
         Dim myStr As String = "update qnbase set [q152]='" & v2 & "' where [q0]=1"
         temp_cmd = New OleDbCommand(myStr, temp_conn)
         temp_cmd.ExecuteNonQuery()
@@ -320,7 +307,6 @@ Partial Public Class Form2
         temp_conn.ConnectionString = DB_CnStr()
         temp_conn.Open()
 
-        temp_cmd = New OleDbCommand
         Dim myStr As String = "update qnbase set [q153]='" & v2 & "' where [q0]=1"
         temp_cmd = New OleDbCommand(myStr, temp_conn)
         temp_cmd.ExecuteNonQuery()

@@ -9,7 +9,7 @@ Public Class Form5
     Sub QiShu()
         Dim strSQL2 As OleDbCommand
         Dim cnn1 As New OleDbConnection()
-        Dim da1 As New OleDbDataAdapter
+        Dim da1 As OleDbDataAdapter
         Dim ds1 As New DataSet
         cnn1.ConnectionString = DB_CnStr()
         cnn1.Open()
@@ -32,7 +32,7 @@ Public Class Form5
     Sub LieBiao()
         Dim strSQL2 As OleDbCommand
         Dim cnn1 As New OleDbConnection()
-        Dim da1 As New OleDbDataAdapter
+        Dim da1 As OleDbDataAdapter
         Dim ds1 As New DataSet
         cnn1.ConnectionString = DB_CnStr()
         cnn1.Open()
