@@ -18,7 +18,7 @@ Partial Public Class Form2
     ''' </summary>
     Private Sub TJ39_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TJ39.TextChanged
         Dim Cn As OleDb.OleDbConnection
-        Dim Rd As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Dim sess As String
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
@@ -41,8 +41,8 @@ Partial Public Class Form2
 
         ' Prize-tier limits go to the jiangxiang row chosen by JiangXiangID, not to qnbase.
         sess = "update jiangxiang set [q39]='" + TJ39.Text + "' where [q0]=" + CStr(JiangXiangID) + ""
-        Rd = New OleDb.OleDbCommand(sess, Cn)
-        Rd.ExecuteNonQuery()
+        cmd = New OleDb.OleDbCommand(sess, Cn)
+        cmd.ExecuteNonQuery()
 
         Cn.Close()
         Cn = Nothing
@@ -50,7 +50,7 @@ Partial Public Class Form2
 
     Private Sub TJ40_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TJ40.TextChanged
         Dim Cn As OleDb.OleDbConnection
-        Dim Rd As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Dim sess As String
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
@@ -67,8 +67,8 @@ Partial Public Class Form2
         TJ40.Text = sess
 
         sess = "update jiangxiang set [q40]='" + TJ40.Text + "' where [q0]=" + CStr(JiangXiangID) + ""
-        Rd = New OleDb.OleDbCommand(sess, Cn)
-        Rd.ExecuteNonQuery()
+        cmd = New OleDb.OleDbCommand(sess, Cn)
+        cmd.ExecuteNonQuery()
 
         Cn.Close()
         Cn = Nothing
@@ -76,7 +76,7 @@ Partial Public Class Form2
 
     Private Sub TJ41_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TJ41.TextChanged
         Dim Cn As OleDb.OleDbConnection
-        Dim Rd As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Dim sess As String
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
@@ -99,8 +99,8 @@ Partial Public Class Form2
         TJ41.Text = sess
 
         sess = "update jiangxiang set [q41]='" + TJ41.Text + "' where [q0]=" + CStr(JiangXiangID) + ""
-        Rd = New OleDb.OleDbCommand(sess, Cn)
-        Rd.ExecuteNonQuery()
+        cmd = New OleDb.OleDbCommand(sess, Cn)
+        cmd.ExecuteNonQuery()
 
         Cn.Close()
         Cn = Nothing
@@ -114,7 +114,7 @@ Partial Public Class Form2
 
     Private Sub T22_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T22.CheckedChanged
         Dim Cn As OleDb.OleDbConnection
-        Dim Rd As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Dim sqlstr As String
         Dim S As String
         ' The stored flag is inverted: checked saves "0", unchecked saves "1".
@@ -130,8 +130,8 @@ Partial Public Class Form2
         ' qnbase holds a single settings row, and every global option is written to the row with
         ' [q0]=1.
         sqlstr = "update qnbase set [q22]='" + S + "' where [q0]=1"
-        Rd = New OleDb.OleDbCommand(sqlstr, Cn)
-        Rd.ExecuteNonQuery()
+        cmd = New OleDb.OleDbCommand(sqlstr, Cn)
+        cmd.ExecuteNonQuery()
 
         Cn.Close()
         Cn = Nothing
@@ -139,7 +139,7 @@ Partial Public Class Form2
 
     Private Sub T13_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T13.CheckedChanged
         Dim Cn As OleDb.OleDbConnection
-        Dim Rd As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Dim sqlstr As String
         Dim S As String
         ' Inverted like the other check boxes: checked saves "0" and turns off the T42 and T43
@@ -163,8 +163,8 @@ Partial Public Class Form2
         Cn.Open()
 
         sqlstr = "update qnbase set [q13]='" + S + "' where [q0]=1"
-        Rd = New OleDb.OleDbCommand(sqlstr, Cn)
-        Rd.ExecuteNonQuery()
+        cmd = New OleDb.OleDbCommand(sqlstr, Cn)
+        cmd.ExecuteNonQuery()
 
         Cn.Close()
         Cn = Nothing
@@ -173,7 +173,7 @@ Partial Public Class Form2
 
     Private Sub T42_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T42.TextChanged
         Dim Cn As OleDb.OleDbConnection
-        Dim Rd As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
@@ -190,8 +190,8 @@ Partial Public Class Form2
 
         Dim sqlstr As String
         sqlstr = "update qnbase set [q42]='" + T42.Text + "' where [q0]=1"
-        Rd = New OleDb.OleDbCommand(sqlstr, Cn)
-        Rd.ExecuteNonQuery()
+        cmd = New OleDb.OleDbCommand(sqlstr, Cn)
+        cmd.ExecuteNonQuery()
 
         Cn.Close()
         Cn = Nothing
@@ -200,7 +200,7 @@ Partial Public Class Form2
 
     Private Sub T43_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T43.TextChanged
         Dim Cn As OleDb.OleDbConnection
-        Dim Rd As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
@@ -217,8 +217,8 @@ Partial Public Class Form2
 
         Dim sqlstr As String
         sqlstr = "update qnbase set [q43]='" + T43.Text + "' where [q0]=1"
-        Rd = New OleDb.OleDbCommand(sqlstr, Cn)
-        Rd.ExecuteNonQuery()
+        cmd = New OleDb.OleDbCommand(sqlstr, Cn)
+        cmd.ExecuteNonQuery()
 
         Cn.Close()
         Cn = Nothing
@@ -230,15 +230,15 @@ Partial Public Class Form2
         If T15.Value <= 0 Then T15.Value = 1
 
         Dim Cn As OleDb.OleDbConnection
-        Dim Rd As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Dim sqlstr As String
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
         sqlstr = "update qnbase set [q15]='" + CStr(T15.Value) + "' where [q0]=1"
-        Rd = New OleDb.OleDbCommand(sqlstr, Cn)
-        Rd.ExecuteNonQuery()
+        cmd = New OleDb.OleDbCommand(sqlstr, Cn)
+        cmd.ExecuteNonQuery()
 
         Cn.Close()
         Cn = Nothing
@@ -246,7 +246,7 @@ Partial Public Class Form2
 
     Private Sub T16_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T16.SelectedIndexChanged
         Dim Cn As OleDb.OleDbConnection
-        Dim Rd As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Dim sqlstr As String
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
@@ -255,9 +255,9 @@ Partial Public Class Form2
         ' OLE DB binds "?" placeholders by position, not by name. The parameter order must match
         ' the order of the placeholders in the SQL.
         sqlstr = "update qnbase set [q16]=? where [q0]=1"
-        Rd = New OleDb.OleDbCommand(sqlstr, Cn)
-        Rd.Parameters.AddWithValue("?", CStr(T16.Text()))
-        Rd.ExecuteNonQuery()
+        cmd = New OleDb.OleDbCommand(sqlstr, Cn)
+        cmd.Parameters.AddWithValue("?", CStr(T16.Text()))
+        cmd.ExecuteNonQuery()
 
         Cn.Close()
         Cn = Nothing
@@ -265,16 +265,16 @@ Partial Public Class Form2
 
     Private Sub T20_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T20.TextChanged
         Dim Cn As OleDb.OleDbConnection
-        Dim Rd As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Dim sqlstr As String
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
         sqlstr = "update qnbase set [q20]=? where [q0]=1"
-        Rd = New OleDb.OleDbCommand(sqlstr, Cn)
-        Rd.Parameters.AddWithValue("?", CStr(T20.Text()))
-        Rd.ExecuteNonQuery()
+        cmd = New OleDb.OleDbCommand(sqlstr, Cn)
+        cmd.Parameters.AddWithValue("?", CStr(T20.Text()))
+        cmd.ExecuteNonQuery()
 
         Cn.Close()
         Cn = Nothing
@@ -287,7 +287,7 @@ Partial Public Class Form2
         ' font and colour, so those same values are written back.
         FontDialog1.ShowDialog()
         Dim Cn As OleDb.OleDbConnection
-        Dim Rd As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Dim sqlstr As String
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
@@ -335,9 +335,9 @@ Partial Public Class Form2
         End If
 
         sqlstr = "update qnbase set [q21]=? where [q0]=1"
-        Rd = New OleDb.OleDbCommand(sqlstr, Cn)
-        Rd.Parameters.AddWithValue("?", CStr(sess))
-        Rd.ExecuteNonQuery()
+        cmd = New OleDb.OleDbCommand(sqlstr, Cn)
+        cmd.Parameters.AddWithValue("?", CStr(sess))
+        cmd.ExecuteNonQuery()
 
         Cn.Close()
         Cn = Nothing
@@ -345,7 +345,7 @@ Partial Public Class Form2
 
     Private Sub T23_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T23.TextChanged
         Dim Cn As OleDb.OleDbConnection
-        Dim Rd As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
@@ -362,8 +362,8 @@ Partial Public Class Form2
 
         Dim sqlstr As String
         sqlstr = "update qnbase set [q23]='" + T23.Text + "' where [q0]=1"
-        Rd = New OleDb.OleDbCommand(sqlstr, Cn)
-        Rd.ExecuteNonQuery()
+        cmd = New OleDb.OleDbCommand(sqlstr, Cn)
+        cmd.ExecuteNonQuery()
 
         Cn.Close()
         Cn = Nothing
@@ -371,7 +371,7 @@ Partial Public Class Form2
 
     Private Sub T24_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T24.TextChanged
         Dim Cn As OleDb.OleDbConnection
-        Dim Rd As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
@@ -388,8 +388,8 @@ Partial Public Class Form2
 
         Dim sqlstr As String
         sqlstr = "update qnbase set [q24]='" + T24.Text + "' where [q0]=1"
-        Rd = New OleDb.OleDbCommand(sqlstr, Cn)
-        Rd.ExecuteNonQuery()
+        cmd = New OleDb.OleDbCommand(sqlstr, Cn)
+        cmd.ExecuteNonQuery()
 
         Cn.Close()
         Cn = Nothing
@@ -397,16 +397,16 @@ Partial Public Class Form2
 
     Private Sub T25_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T25.TextChanged
         Dim Cn As OleDb.OleDbConnection
-        Dim Rd As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Dim sqlstr As String
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
         sqlstr = "update qnbase set [q25]=? where [q0]=1"
-        Rd = New OleDb.OleDbCommand(sqlstr, Cn)
-        Rd.Parameters.AddWithValue("?", CStr(T25.Text()))
-        Rd.ExecuteNonQuery()
+        cmd = New OleDb.OleDbCommand(sqlstr, Cn)
+        cmd.Parameters.AddWithValue("?", CStr(T25.Text()))
+        cmd.ExecuteNonQuery()
 
         Cn.Close()
         Cn = Nothing
@@ -418,7 +418,7 @@ Partial Public Class Form2
         ' As in B21_Click, Cancel writes back the button's current font and colour.
         FontDialog1.ShowDialog()
         Dim Cn As OleDb.OleDbConnection
-        Dim Rd As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Dim sqlstr As String
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
@@ -463,9 +463,9 @@ Partial Public Class Form2
 
 
         sqlstr = "update qnbase set [q26]=? where [q0]=1"
-        Rd = New OleDb.OleDbCommand(sqlstr, Cn)
-        Rd.Parameters.AddWithValue("?", CStr(sess))
-        Rd.ExecuteNonQuery()
+        cmd = New OleDb.OleDbCommand(sqlstr, Cn)
+        cmd.Parameters.AddWithValue("?", CStr(sess))
+        cmd.ExecuteNonQuery()
 
         Cn.Close()
         Cn = Nothing
@@ -473,7 +473,7 @@ Partial Public Class Form2
 
     Private Sub T28_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T28.TextChanged
         Dim Cn As OleDb.OleDbConnection
-        Dim Rd As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
@@ -490,8 +490,8 @@ Partial Public Class Form2
 
         Dim sqlstr As String
         sqlstr = "update qnbase set [q28]='" + T28.Text + "' where [q0]=1"
-        Rd = New OleDb.OleDbCommand(sqlstr, Cn)
-        Rd.ExecuteNonQuery()
+        cmd = New OleDb.OleDbCommand(sqlstr, Cn)
+        cmd.ExecuteNonQuery()
 
         Cn.Close()
         Cn = Nothing
@@ -499,7 +499,7 @@ Partial Public Class Form2
 
     Private Sub T29_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T29.TextChanged
         Dim Cn As OleDb.OleDbConnection
-        Dim Rd As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
@@ -516,8 +516,8 @@ Partial Public Class Form2
 
         Dim sqlstr As String
         sqlstr = "update qnbase set [q29]='" + T29.Text + "' where [q0]=1"
-        Rd = New OleDb.OleDbCommand(sqlstr, Cn)
-        Rd.ExecuteNonQuery()
+        cmd = New OleDb.OleDbCommand(sqlstr, Cn)
+        cmd.ExecuteNonQuery()
 
         Cn.Close()
         Cn = Nothing
@@ -528,16 +528,16 @@ Partial Public Class Form2
     ''' </summary>
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
         Dim Cn As OleDb.OleDbConnection
-        Dim Rd As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Dim sqlstr As String
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
         sqlstr = "update qnbase set [q1]=? where [q0]=1"
-        Rd = New OleDb.OleDbCommand(sqlstr, Cn)
-        Rd.Parameters.AddWithValue("?", CStr(TextBox1.Text()))
-        Rd.ExecuteNonQuery()
+        cmd = New OleDb.OleDbCommand(sqlstr, Cn)
+        cmd.Parameters.AddWithValue("?", CStr(TextBox1.Text()))
+        cmd.ExecuteNonQuery()
 
         Cn.Close()
         Cn = Nothing
@@ -641,16 +641,16 @@ Partial Public Class Form2
 
     Private Sub T2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T2.SelectedIndexChanged
         Dim Cn As OleDb.OleDbConnection
-        Dim Rd As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Dim sqlstr As String
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
         sqlstr = "update qnbase set [q2]=? where [q0]=1"
-        Rd = New OleDb.OleDbCommand(sqlstr, Cn)
-        Rd.Parameters.AddWithValue("?", CStr(T2.Text()))
-        Rd.ExecuteNonQuery()
+        cmd = New OleDb.OleDbCommand(sqlstr, Cn)
+        cmd.Parameters.AddWithValue("?", CStr(T2.Text()))
+        cmd.ExecuteNonQuery()
 
         Cn.Close()
         Cn = Nothing
@@ -658,16 +658,16 @@ Partial Public Class Form2
 
     Private Sub T3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T3.TextChanged
         Dim Cn As OleDb.OleDbConnection
-        Dim Rd As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Dim sqlstr As String
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
         sqlstr = "update qnbase set [q3]=? where [q0]=1"
-        Rd = New OleDb.OleDbCommand(sqlstr, Cn)
-        Rd.Parameters.AddWithValue("?", CStr(T3.Text()))
-        Rd.ExecuteNonQuery()
+        cmd = New OleDb.OleDbCommand(sqlstr, Cn)
+        cmd.Parameters.AddWithValue("?", CStr(T3.Text()))
+        cmd.ExecuteNonQuery()
 
         Cn.Close()
         Cn = Nothing
@@ -678,7 +678,7 @@ Partial Public Class Form2
 
     Private Sub T5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T5.CheckedChanged
         Dim Cn As OleDb.OleDbConnection
-        Dim Rd As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Dim sqlstr As String
         Dim S As String
         If T5.Checked Then
@@ -691,8 +691,8 @@ Partial Public Class Form2
         Cn.Open()
 
         sqlstr = "update qnbase set [q5]='" + S + "' where [q0]=1"
-        Rd = New OleDb.OleDbCommand(sqlstr, Cn)
-        Rd.ExecuteNonQuery()
+        cmd = New OleDb.OleDbCommand(sqlstr, Cn)
+        cmd.ExecuteNonQuery()
 
         Cn.Close()
         Cn = Nothing
@@ -700,15 +700,15 @@ Partial Public Class Form2
 
     Private Sub T6_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T6.ValueChanged
         Dim Cn As OleDb.OleDbConnection
-        Dim Rd As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Dim sqlstr As String
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
         sqlstr = "update qnbase set [q6]='" + CStr(T6.Value) + "' where [q0]=1"
-        Rd = New OleDb.OleDbCommand(sqlstr, Cn)
-        Rd.ExecuteNonQuery()
+        cmd = New OleDb.OleDbCommand(sqlstr, Cn)
+        cmd.ExecuteNonQuery()
 
         Cn.Close()
         Cn = Nothing
@@ -717,15 +717,15 @@ Partial Public Class Form2
 
     Private Sub T7_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T7.ValueChanged
         Dim Cn As OleDb.OleDbConnection
-        Dim Rd As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Dim sqlstr As String
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
         sqlstr = "update qnbase set [q7]='" + CStr(T7.Value) + "' where [q0]=1"
-        Rd = New OleDb.OleDbCommand(sqlstr, Cn)
-        Rd.ExecuteNonQuery()
+        cmd = New OleDb.OleDbCommand(sqlstr, Cn)
+        cmd.ExecuteNonQuery()
 
         Cn.Close()
         Cn = Nothing
@@ -733,16 +733,16 @@ Partial Public Class Form2
 
     Private Sub T17_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T17.TextChanged
         Dim Cn As OleDb.OleDbConnection
-        Dim Rd As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Dim sqlstr As String
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
         sqlstr = "update qnbase set [q17]=? where [q0]=1"
-        Rd = New OleDb.OleDbCommand(sqlstr, Cn)
-        Rd.Parameters.AddWithValue("?", CStr(T17.Text()))
-        Rd.ExecuteNonQuery()
+        cmd = New OleDb.OleDbCommand(sqlstr, Cn)
+        cmd.Parameters.AddWithValue("?", CStr(T17.Text()))
+        cmd.ExecuteNonQuery()
 
         Cn.Close()
         Cn = Nothing
@@ -801,16 +801,16 @@ Partial Public Class Form2
     End Sub
     Private Sub T8_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T8.TextChanged
         Dim Cn As OleDb.OleDbConnection
-        Dim Rd As OleDb.OleDbCommand
+        Dim cmd As OleDb.OleDbCommand
         Dim sqlstr As String
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
         sqlstr = "update qnbase set [q8]=? where [q0]=1"
-        Rd = New OleDb.OleDbCommand(sqlstr, Cn)
-        Rd.Parameters.AddWithValue("?", CStr(T8.Text()))
-        Rd.ExecuteNonQuery()
+        cmd = New OleDb.OleDbCommand(sqlstr, Cn)
+        cmd.Parameters.AddWithValue("?", CStr(T8.Text()))
+        cmd.ExecuteNonQuery()
 
         Cn.Close()
         Cn = Nothing

@@ -18,37 +18,37 @@ Partial Public Class Form2
     ''' row has q0=1, the update changes nothing and raises no error.
     ''' </summary>
     Private Sub T53_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T53.TextChanged
-        Dim bString As OleDbConnection = New OleDbConnection
-        bString.ConnectionString = DB_CnStr()
-        bString.Open()
+        Dim cn As OleDbConnection = New OleDbConnection
+        cn.ConnectionString = DB_CnStr()
+        cn.Open()
 
-        Dim Con As String
-        Con = Me.T53.Text
-        If IsDBNull(Con) Then
-            Con = ""
+        Dim txt As String
+        txt = Me.T53.Text
+        If IsDBNull(txt) Then
+            txt = ""
         Else
             ' Non-numeric text is cleared rather than rejected, so the stored value becomes an
             ' empty string.
-            If Not ShiZhengShu(Con) Then
-                Con = ""
+            If Not ShiZhengShu(txt) Then
+                txt = ""
             Else
                 ' ShiZhengShu accepts decimals, and CType rounds half to even: "3.5" becomes 4,
                 ' "2.5" becomes 2 and "007" becomes 7. The Integer turns back into plain digits
                 ' when it is assigned to the String.
-                Con = CType(Con, Integer)
+                txt = CType(txt, Integer)
             End If
         End If
         ' Assigning a different text raises TextChanged again. The second pass finds the text
         ' already normalised, leaves it alone and stops, at the cost of one more update.
-        Me.T53.Text = Con
+        Me.T53.Text = txt
 
         Dim OleCom As OleDbCommand
         ' The value goes in as a text literal, so q53 holds either digits or an empty string.
         Dim OleStr As String = "update qnbase set [q53]='" & Me.T53.Text & "' where [q0]=1"
-        OleCom = New OleDbCommand(OleStr, bString)
+        OleCom = New OleDbCommand(OleStr, cn)
         OleCom.ExecuteNonQuery()
-        bString.Close()
-        bString = Nothing
+        cn.Close()
+        cn = Nothing
     End Sub
 
 
@@ -56,87 +56,87 @@ Partial Public Class Form2
     ''' This uses the same normalise-then-save steps as T53, for q54.
     ''' </summary>
     Private Sub T54_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T54.TextChanged
-        Dim bString As OleDbConnection = New OleDbConnection
-        bString.ConnectionString = DB_CnStr()
-        bString.Open()
+        Dim cn As OleDbConnection = New OleDbConnection
+        cn.ConnectionString = DB_CnStr()
+        cn.Open()
 
-        Dim Con As String
-        Con = Me.T54.Text
-        If IsDBNull(Con) Then
-            Con = ""
+        Dim txt As String
+        txt = Me.T54.Text
+        If IsDBNull(txt) Then
+            txt = ""
         Else
-            If Not ShiZhengShu(Con) Then
-                Con = ""
+            If Not ShiZhengShu(txt) Then
+                txt = ""
             Else
-                Con = CType(Con, Integer)
+                txt = CType(txt, Integer)
             End If
         End If
-        Me.T54.Text = Con
+        Me.T54.Text = txt
 
         Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q54]='" & Me.T54.Text & "' where [q0]=1"
-        OleCom = New OleDbCommand(OleStr, bString)
+        OleCom = New OleDbCommand(OleStr, cn)
         OleCom.ExecuteNonQuery()
-        bString.Close()
-        bString = Nothing
+        cn.Close()
+        cn = Nothing
     End Sub
 
     ''' <summary>
     ''' This uses the same normalise-then-save steps as T53, for q55.
     ''' </summary>
     Private Sub T55_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T55.TextChanged
-        Dim bString As OleDbConnection = New OleDbConnection
-        bString.ConnectionString = DB_CnStr()
-        bString.Open()
+        Dim cn As OleDbConnection = New OleDbConnection
+        cn.ConnectionString = DB_CnStr()
+        cn.Open()
 
-        Dim Con As String
-        Con = Me.T55.Text
-        If IsDBNull(Con) Then
-            Con = ""
+        Dim txt As String
+        txt = Me.T55.Text
+        If IsDBNull(txt) Then
+            txt = ""
         Else
-            If Not ShiZhengShu(Con) Then
-                Con = ""
+            If Not ShiZhengShu(txt) Then
+                txt = ""
             Else
-                Con = CType(Con, Integer)
+                txt = CType(txt, Integer)
             End If
         End If
-        Me.T55.Text = Con
+        Me.T55.Text = txt
 
         Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q55]='" & Me.T55.Text & "' where [q0]=1"
-        OleCom = New OleDbCommand(OleStr, bString)
+        OleCom = New OleDbCommand(OleStr, cn)
         OleCom.ExecuteNonQuery()
-        bString.Close()
-        bString = Nothing
+        cn.Close()
+        cn = Nothing
     End Sub
 
     ''' <summary>
     ''' This uses the same normalise-then-save steps as T53, for q56.
     ''' </summary>
     Private Sub T56_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T56.TextChanged
-        Dim bString As OleDbConnection = New OleDbConnection
-        bString.ConnectionString = DB_CnStr()
-        bString.Open()
+        Dim cn As OleDbConnection = New OleDbConnection
+        cn.ConnectionString = DB_CnStr()
+        cn.Open()
 
-        Dim Con As String
-        Con = Me.T56.Text
-        If IsDBNull(Con) Then
-            Con = ""
+        Dim txt As String
+        txt = Me.T56.Text
+        If IsDBNull(txt) Then
+            txt = ""
         Else
-            If Not ShiZhengShu(Con) Then
-                Con = ""
+            If Not ShiZhengShu(txt) Then
+                txt = ""
             Else
-                Con = CType(Con, Integer)
+                txt = CType(txt, Integer)
             End If
         End If
-        Me.T56.Text = Con
+        Me.T56.Text = txt
 
         Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q56]='" & Me.T56.Text & "' where [q0]=1"
-        OleCom = New OleDbCommand(OleStr, bString)
+        OleCom = New OleDbCommand(OleStr, cn)
         OleCom.ExecuteNonQuery()
-        bString.Close()
-        bString = Nothing
+        cn.Close()
+        cn = Nothing
     End Sub
 
     Private Sub T52_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T52.ValueChanged
@@ -146,17 +146,17 @@ Partial Public Class Form2
             T52.Value = 1
         End If
 
-        Dim bString As OleDbConnection = New OleDbConnection
-        bString.ConnectionString = DB_CnStr()
-        bString.Open()
+        Dim cn As OleDbConnection = New OleDbConnection
+        cn.ConnectionString = DB_CnStr()
+        cn.Open()
 
         Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q52]='" & T52.Value & "' where [q0]=1"
-        OleCom = New OleDbCommand(OleStr, bString)
+        OleCom = New OleDbCommand(OleStr, cn)
         OleCom.ExecuteNonQuery()
 
-        bString.Close()
-        bString = Nothing
+        cn.Close()
+        cn = Nothing
     End Sub
 
     ''' <summary>
@@ -164,17 +164,17 @@ Partial Public Class Form2
     ''' of Form1.Button2 in line with that state.
     ''' </summary>
     Sub QingChuJiang()
-        Dim bString As OleDbConnection = New OleDbConnection
-        bString.ConnectionString = DB_CnStr()
-        bString.Open()
+        Dim cn As OleDbConnection = New OleDbConnection
+        cn.ConnectionString = DB_CnStr()
+        cn.Open()
 
         Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q91]='-1',[q92]='0' where [q0]=1"
-        OleCom = New OleDbCommand(OleStr, bString)
+        OleCom = New OleDbCommand(OleStr, cn)
         OleCom.ExecuteNonQuery()
 
-        bString.Close()
-        bString = Nothing
+        cn.Close()
+        cn = Nothing
 
         LZhuangTai.Text = "抽奖尚未开始"
         JXEdit = True
@@ -182,20 +182,20 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T100_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T100.SelectedIndexChanged
-        Dim bString As OleDbConnection = New OleDbConnection
-        bString.ConnectionString = DB_CnStr()
-        bString.Open()
+        Dim cn As OleDbConnection = New OleDbConnection
+        cn.ConnectionString = DB_CnStr()
+        cn.Open()
 
         Dim OleCom As OleDbCommand
         ' OleDb binds ? placeholders by position, not by the name passed to AddWithValue. Any
         ' further placeholder needs its parameter added in the same order.
         Dim OleStr As String = "update qnbase set [q100]=? where [q0]=1"
-        OleCom = New OleDbCommand(OleStr, bString)
+        OleCom = New OleDbCommand(OleStr, cn)
         OleCom.Parameters.AddWithValue("?", Me.T100.Text)
         OleCom.ExecuteNonQuery()
 
-        bString.Close()
-        bString = Nothing
+        cn.Close()
+        cn = Nothing
     End Sub
 
     Private Sub T103_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles T103.Click
@@ -205,9 +205,9 @@ Partial Public Class Form2
         ' above, so the button's current font is saved again unchanged.
         Me.FontDialog1.ShowDialog()
 
-        Dim bString As OleDbConnection = New OleDbConnection
-        bString.ConnectionString = DB_CnStr()
-        bString.Open()
+        Dim cn As OleDbConnection = New OleDbConnection
+        cn.ConnectionString = DB_CnStr()
+        cn.Open()
 
         Me.T103.Font = Me.FontDialog1.Font
         Me.T103.ForeColor = Me.FontDialog1.Color
@@ -233,12 +233,12 @@ Partial Public Class Form2
 
         Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q103]=? where [q0]=1"
-        OleCom = New OleDbCommand(OleStr, bString)
+        OleCom = New OleDbCommand(OleStr, cn)
         OleCom.Parameters.AddWithValue("?", FontStr)
         OleCom.ExecuteNonQuery()
 
-        bString.Close()
-        bString = Nothing
+        cn.Close()
+        cn = Nothing
     End Sub
     Private Sub Button5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button5.Click
         Me.OpenFileDialog1.FileName = ""
@@ -269,18 +269,18 @@ Partial Public Class Form2
     End Sub
 
     Private Sub T104_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T104.TextChanged
-        Dim bString As OleDbConnection = New OleDbConnection
-        bString.ConnectionString = DB_CnStr()
-        bString.Open()
+        Dim cn As OleDbConnection = New OleDbConnection
+        cn.ConnectionString = DB_CnStr()
+        cn.Open()
 
         Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q104]=? where [q0]=1"
-        OleCom = New OleDbCommand(OleStr, bString)
+        OleCom = New OleDbCommand(OleStr, cn)
         OleCom.Parameters.AddWithValue("?", Me.T104.Text)
         OleCom.ExecuteNonQuery()
 
-        bString.Close()
-        bString = Nothing
+        cn.Close()
+        cn = Nothing
     End Sub
     ''' <summary>
     ''' These handlers stop the previewed sound when a picker button loses focus.
@@ -326,17 +326,17 @@ Partial Public Class Form2
             Me.T3.Text = "/shuju/tu/"
         End If
 
-        Dim bString As OleDbConnection = New OleDbConnection
-        bString.ConnectionString = DB_CnStr()
-        bString.Open()
+        Dim cn As OleDbConnection = New OleDbConnection
+        cn.ConnectionString = DB_CnStr()
+        cn.Open()
 
         Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q119]='" & ChkString & "' where [q0]=1"
-        OleCom = New OleDbCommand(OleStr, bString)
+        OleCom = New OleDbCommand(OleStr, cn)
         OleCom.ExecuteNonQuery()
 
-        bString.Close()
-        bString = Nothing
+        cn.Close()
+        cn = Nothing
     End Sub
 
     Private Sub TJ42_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TJ42.CheckedChanged
@@ -344,90 +344,90 @@ Partial Public Class Form2
         ' The flag is stored inverted: checked saves "0" and unchecked saves "1".
         If Me.TJ42.Checked Then ChkString = "0" Else ChkString = "1"
 
-        Dim bString As OleDbConnection = New OleDbConnection
-        bString.ConnectionString = DB_CnStr()
-        bString.Open()
+        Dim cn As OleDbConnection = New OleDbConnection
+        cn.ConnectionString = DB_CnStr()
+        cn.Open()
 
         Dim OleCom As OleDbCommand
         Dim OleStr As String = "update jiangxiang set [q42]='" & ChkString & "' where [q0]=" & JiangXiangID & ""
-        OleCom = New OleDbCommand(OleStr, bString)
+        OleCom = New OleDbCommand(OleStr, cn)
         OleCom.ExecuteNonQuery()
 
-        bString.Close()
-        bString = Nothing
+        cn.Close()
+        cn = Nothing
     End Sub
 
     ''' <summary>
     ''' This uses the same normalise-then-save steps as T53, for q43 of the current jiangxiang row.
     ''' </summary>
     Private Sub TJ43_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TJ43.TextChanged
-        Dim bString As OleDbConnection = New OleDbConnection
-        bString.ConnectionString = DB_CnStr()
-        bString.Open()
+        Dim cn As OleDbConnection = New OleDbConnection
+        cn.ConnectionString = DB_CnStr()
+        cn.Open()
 
-        Dim Con As String
-        Con = Me.TJ43.Text
-        If IsDBNull(Con) Then
-            Con = ""
+        Dim txt As String
+        txt = Me.TJ43.Text
+        If IsDBNull(txt) Then
+            txt = ""
         Else
-            If Not ShiZhengShu(Con) Then
-                Con = ""
+            If Not ShiZhengShu(txt) Then
+                txt = ""
             Else
-                Con = CType(Con, Integer)
+                txt = CType(txt, Integer)
             End If
         End If
-        Me.TJ43.Text = Con
+        Me.TJ43.Text = txt
 
         Dim OleCom As OleDbCommand
         Dim OleStr As String = "update jiangxiang set [q43]='" & Me.TJ43.Text & "' where [q0]=" & JiangXiangID & ""
-        OleCom = New OleDbCommand(OleStr, bString)
+        OleCom = New OleDbCommand(OleStr, cn)
         OleCom.ExecuteNonQuery()
 
-        bString.Close()
-        bString = Nothing
+        cn.Close()
+        cn = Nothing
     End Sub
     ''' <summary>
     ''' This uses the same normalise-then-save steps as T53, for q44 of the current jiangxiang row.
     ''' </summary>
     Private Sub T44_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TJ44.TextChanged
-        Dim bString As OleDbConnection = New OleDbConnection
-        bString.ConnectionString = DB_CnStr()
-        bString.Open()
+        Dim cn As OleDbConnection = New OleDbConnection
+        cn.ConnectionString = DB_CnStr()
+        cn.Open()
 
-        Dim Con As String
-        Con = Me.TJ44.Text
-        If IsDBNull(Con) Then
-            Con = ""
+        Dim txt As String
+        txt = Me.TJ44.Text
+        If IsDBNull(txt) Then
+            txt = ""
         Else
-            If Not ShiZhengShu(Con) Then
-                Con = ""
+            If Not ShiZhengShu(txt) Then
+                txt = ""
             Else
-                Con = CType(Con, Integer)
+                txt = CType(txt, Integer)
             End If
         End If
-        Me.TJ44.Text = Con
+        Me.TJ44.Text = txt
 
         Dim OleCom As OleDbCommand
         Dim OleStr As String = "update jiangxiang set [q44]='" & Me.TJ44.Text & "' where [q0]=" & JiangXiangID & ""
-        OleCom = New OleDbCommand(OleStr, bString)
+        OleCom = New OleDbCommand(OleStr, cn)
         OleCom.ExecuteNonQuery()
 
-        bString.Close()
-        bString = Nothing
+        cn.Close()
+        cn = Nothing
     End Sub
     Private Sub TJ45_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TJ45.SelectedIndexChanged
-        Dim bString As OleDbConnection = New OleDbConnection
-        bString.ConnectionString = DB_CnStr()
-        bString.Open()
+        Dim cn As OleDbConnection = New OleDbConnection
+        cn.ConnectionString = DB_CnStr()
+        cn.Open()
 
         Dim OleCom As OleDbCommand
         Dim OleStr As String = "update jiangxiang set [q45]=? where [q0]=" & JiangXiangID & ""
-        OleCom = New OleDbCommand(OleStr, bString)
+        OleCom = New OleDbCommand(OleStr, cn)
         OleCom.Parameters.AddWithValue("?", Me.TJ45.Text)
         OleCom.ExecuteNonQuery()
 
-        bString.Close()
-        bString = Nothing
+        cn.Close()
+        cn = Nothing
     End Sub
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         My.Forms.Form7.Show()
@@ -441,31 +441,31 @@ Partial Public Class Form2
             ChkString = "1"
         End If
 
-        Dim bString As OleDbConnection = New OleDbConnection
-        bString.ConnectionString = DB_CnStr()
-        bString.Open()
+        Dim cn As OleDbConnection = New OleDbConnection
+        cn.ConnectionString = DB_CnStr()
+        cn.Open()
 
         Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q105]='" & ChkString & "' where [q0]=1"
-        OleCom = New OleDbCommand(OleStr, bString)
+        OleCom = New OleDbCommand(OleStr, cn)
         OleCom.ExecuteNonQuery()
 
-        bString.Close()
-        bString = Nothing
+        cn.Close()
+        cn = Nothing
     End Sub
     Private Sub T106_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T106.TextChanged
-        Dim bString As OleDbConnection = New OleDbConnection
-        bString.ConnectionString = DB_CnStr()
-        bString.Open()
+        Dim cn As OleDbConnection = New OleDbConnection
+        cn.ConnectionString = DB_CnStr()
+        cn.Open()
 
         Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q106]=? where [q0]=1"
-        OleCom = New OleDbCommand(OleStr, bString)
+        OleCom = New OleDbCommand(OleStr, cn)
         OleCom.Parameters.AddWithValue("?", Me.T106.Text)
         OleCom.ExecuteNonQuery()
 
-        bString.Close()
-        bString = Nothing
+        cn.Close()
+        cn = Nothing
     End Sub
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         Try
@@ -503,32 +503,32 @@ Partial Public Class Form2
         End Try
     End Sub
     Private Sub T107_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T107.SelectedIndexChanged
-        Dim bString As OleDbConnection = New OleDbConnection
-        bString.ConnectionString = DB_CnStr()
-        bString.Open()
+        Dim cn As OleDbConnection = New OleDbConnection
+        cn.ConnectionString = DB_CnStr()
+        cn.Open()
 
         Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q107]=? where [q0]=1"
-        OleCom = New OleDbCommand(OleStr, bString)
+        OleCom = New OleDbCommand(OleStr, cn)
         OleCom.Parameters.AddWithValue("?", Me.T107.Text)
         OleCom.ExecuteNonQuery()
 
-        bString.Close()
-        bString = Nothing
+        cn.Close()
+        cn = Nothing
     End Sub
     Private Sub T108_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T108.TextChanged
-        Dim bString As OleDbConnection = New OleDbConnection
-        bString.ConnectionString = DB_CnStr()
-        bString.Open()
+        Dim cn As OleDbConnection = New OleDbConnection
+        cn.ConnectionString = DB_CnStr()
+        cn.Open()
 
         Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q108]=? where [q0]=1"
-        OleCom = New OleDbCommand(OleStr, bString)
+        OleCom = New OleDbCommand(OleStr, cn)
         OleCom.Parameters.AddWithValue("?", Me.T108.Text)
         OleCom.ExecuteNonQuery()
 
-        bString.Close()
-        bString = Nothing
+        cn.Close()
+        cn = Nothing
     End Sub
     ''' <summary>
     ''' This is the same pick, copy and preview flow as Button5_Click, but it fills T108, which
@@ -555,148 +555,148 @@ Partial Public Class Form2
         End If
     End Sub
     Private Sub T109_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T109.TextChanged
-        Dim bString As OleDbConnection = New OleDbConnection
-        bString.ConnectionString = DB_CnStr()
-        bString.Open()
+        Dim cn As OleDbConnection = New OleDbConnection
+        cn.ConnectionString = DB_CnStr()
+        cn.Open()
 
         Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q109]=? where [q0]=1"
-        OleCom = New OleDbCommand(OleStr, bString)
+        OleCom = New OleDbCommand(OleStr, cn)
         OleCom.Parameters.AddWithValue("?", Me.T109.Text)
         OleCom.ExecuteNonQuery()
 
-        bString.Close()
-        bString = Nothing
+        cn.Close()
+        cn = Nothing
     End Sub
     Private Sub T113_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T113.TextChanged
-        Dim bString As OleDbConnection = New OleDbConnection
-        bString.ConnectionString = DB_CnStr()
-        bString.Open()
+        Dim cn As OleDbConnection = New OleDbConnection
+        cn.ConnectionString = DB_CnStr()
+        cn.Open()
 
         Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q113]=? where [q0]=1"
-        OleCom = New OleDbCommand(OleStr, bString)
+        OleCom = New OleDbCommand(OleStr, cn)
         OleCom.Parameters.AddWithValue("?", Me.T113.Text)
         OleCom.ExecuteNonQuery()
 
-        bString.Close()
-        bString = Nothing
+        cn.Close()
+        cn = Nothing
     End Sub
     ''' <summary>
     ''' This uses the same normalise-then-save steps as T53, for q111.
     ''' </summary>
     Private Sub T111_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T111.TextChanged
-        Dim bString As OleDbConnection = New OleDbConnection
-        bString.ConnectionString = DB_CnStr()
-        bString.Open()
+        Dim cn As OleDbConnection = New OleDbConnection
+        cn.ConnectionString = DB_CnStr()
+        cn.Open()
 
-        Dim Con As String
-        Con = Me.T111.Text
-        If IsDBNull(Con) Then
-            Con = ""
+        Dim txt As String
+        txt = Me.T111.Text
+        If IsDBNull(txt) Then
+            txt = ""
         Else
-            If Not ShiZhengShu(Con) Then
-                Con = ""
+            If Not ShiZhengShu(txt) Then
+                txt = ""
             Else
-                Con = CType(Con, Integer)
+                txt = CType(txt, Integer)
             End If
         End If
-        Me.T111.Text = Con
+        Me.T111.Text = txt
 
         Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q111]='" & Me.T111.Text & "' where [q0]=1"
-        OleCom = New OleDbCommand(OleStr, bString)
+        OleCom = New OleDbCommand(OleStr, cn)
         OleCom.ExecuteNonQuery()
 
-        bString.Close()
-        bString = Nothing
+        cn.Close()
+        cn = Nothing
     End Sub
     ''' <summary>
     ''' This uses the same normalise-then-save steps as T53, for q112.
     ''' </summary>
     Private Sub T112_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T112.TextChanged
-        Dim bString As OleDbConnection = New OleDbConnection
-        bString.ConnectionString = DB_CnStr()
-        bString.Open()
+        Dim cn As OleDbConnection = New OleDbConnection
+        cn.ConnectionString = DB_CnStr()
+        cn.Open()
 
-        Dim Con As String
-        Con = Me.T112.Text
-        If IsDBNull(Con) Then
-            Con = ""
+        Dim txt As String
+        txt = Me.T112.Text
+        If IsDBNull(txt) Then
+            txt = ""
         Else
-            If Not ShiZhengShu(Con) Then
-                Con = ""
+            If Not ShiZhengShu(txt) Then
+                txt = ""
             Else
-                Con = CType(Con, Integer)
+                txt = CType(txt, Integer)
             End If
         End If
-        Me.T112.Text = Con
+        Me.T112.Text = txt
 
         Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q112]='" & Me.T112.Text & "' where [q0]=1"
-        OleCom = New OleDbCommand(OleStr, bString)
+        OleCom = New OleDbCommand(OleStr, cn)
         OleCom.ExecuteNonQuery()
 
-        bString.Close()
-        bString = Nothing
+        cn.Close()
+        cn = Nothing
     End Sub
     ''' <summary>
     ''' This uses the same normalise-then-save steps as T53, for q115.
     ''' </summary>
     Private Sub T115_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T115.TextChanged
-        Dim bString As OleDbConnection = New OleDbConnection
-        bString.ConnectionString = DB_CnStr()
-        bString.Open()
+        Dim cn As OleDbConnection = New OleDbConnection
+        cn.ConnectionString = DB_CnStr()
+        cn.Open()
 
-        Dim Con As String
-        Con = Me.T115.Text
-        If IsDBNull(Con) Then
-            Con = ""
+        Dim txt As String
+        txt = Me.T115.Text
+        If IsDBNull(txt) Then
+            txt = ""
         Else
-            If Not ShiZhengShu(Con) Then
-                Con = ""
+            If Not ShiZhengShu(txt) Then
+                txt = ""
             Else
-                Con = CType(Con, Integer)
+                txt = CType(txt, Integer)
             End If
         End If
-        Me.T115.Text = Con
+        Me.T115.Text = txt
 
         Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q115]='" & Me.T115.Text & "' where [q0]=1"
-        OleCom = New OleDbCommand(OleStr, bString)
+        OleCom = New OleDbCommand(OleStr, cn)
         OleCom.ExecuteNonQuery()
 
-        bString.Close()
-        bString = Nothing
+        cn.Close()
+        cn = Nothing
     End Sub
     ''' <summary>
     ''' This uses the same normalise-then-save steps as T53, for q116.
     ''' </summary>
     Private Sub T116_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles T116.TextChanged
-        Dim bString As OleDbConnection = New OleDbConnection
-        bString.ConnectionString = DB_CnStr()
-        bString.Open()
+        Dim cn As OleDbConnection = New OleDbConnection
+        cn.ConnectionString = DB_CnStr()
+        cn.Open()
 
-        Dim Con As String
-        Con = Me.T116.Text
-        If IsDBNull(Con) Then
-            Con = ""
+        Dim txt As String
+        txt = Me.T116.Text
+        If IsDBNull(txt) Then
+            txt = ""
         Else
-            If Not ShiZhengShu(Con) Then
-                Con = ""
+            If Not ShiZhengShu(txt) Then
+                txt = ""
             Else
-                Con = CType(Con, Integer)
+                txt = CType(txt, Integer)
             End If
         End If
-        Me.T116.Text = Con
+        Me.T116.Text = txt
 
         Dim OleCom As OleDbCommand
         Dim OleStr As String = "update qnbase set [q116]='" & Me.T116.Text & "' where [q0]=1"
-        OleCom = New OleDbCommand(OleStr, bString)
+        OleCom = New OleDbCommand(OleStr, cn)
         OleCom.ExecuteNonQuery()
 
-        bString.Close()
-        bString = Nothing
+        cn.Close()
+        cn = Nothing
     End Sub
 
 End Class

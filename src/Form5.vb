@@ -7,68 +7,68 @@ Public Class Form5
     End Sub
 
     Sub QiShu()
-        Dim strSQL2 As OleDbCommand
-        Dim cnn1 As New OleDbConnection()
-        Dim da1 As OleDbDataAdapter
-        Dim ds1 As New DataSet
-        cnn1.ConnectionString = DB_CnStr()
-        cnn1.Open()
-        strSQL2 = New OleDbCommand()
-        strSQL2.Connection = cnn1
+        Dim cmd As OleDbCommand
+        Dim cn As New OleDbConnection()
+        Dim da As OleDbDataAdapter
+        Dim ds As New DataSet
+        cn.ConnectionString = DB_CnStr()
+        cn.Open()
+        cmd = New OleDbCommand()
+        cmd.Connection = cn
         ' One entry per Q11 and Q6 pair, highest Q11 first. The Q6 value becomes SelectedValue.
-        strSQL2.CommandText = "Select distinct Q11,Q6 From shuju order by Q11 desc"
-        da1 = New OleDbDataAdapter(strSQL2)
+        cmd.CommandText = "Select distinct Q11,Q6 From shuju order by Q11 desc"
+        da = New OleDbDataAdapter(cmd)
         Try
-            da1.Fill(ds1, "shuju")
+            da.Fill(ds, "shuju")
         Finally
-            cnn1.Close()
+            cn.Close()
         End Try
         ComboBox1.DisplayMember = "Q11"
         ComboBox1.ValueMember = "Q6"
-        ComboBox1.DataSource = ds1.Tables(0)
-        cnn1 = Nothing
+        ComboBox1.DataSource = ds.Tables(0)
+        cn = Nothing
     End Sub
 
     Sub LieBiao()
-        Dim strSQL2 As OleDbCommand
-        Dim cnn1 As New OleDbConnection()
-        Dim da1 As OleDbDataAdapter
-        Dim ds1 As New DataSet
-        cnn1.ConnectionString = DB_CnStr()
-        cnn1.Open()
-        strSQL2 = New OleDbCommand()
-        strSQL2.Connection = cnn1
-        strSQL2.CommandText = "Select * From shuju where q11=? order by Q11 desc"
+        Dim cmd As OleDbCommand
+        Dim cn As New OleDbConnection()
+        Dim da As OleDbDataAdapter
+        Dim ds As New DataSet
+        cn.ConnectionString = DB_CnStr()
+        cn.Open()
+        cmd = New OleDbCommand()
+        cmd.Connection = cn
+        cmd.CommandText = "Select * From shuju where q11=? order by Q11 desc"
         ' OleDb parameters match by position, so the "?" name is ignored.
-        strSQL2.Parameters.AddWithValue("?", ComboBox1.Text)
-        da1 = New OleDbDataAdapter(strSQL2)
+        cmd.Parameters.AddWithValue("?", ComboBox1.Text)
+        da = New OleDbDataAdapter(cmd)
         Try
-            da1.Fill(ds1, "shuju")
+            da.Fill(ds, "shuju")
         Finally
-            cnn1.Close()
+            cn.Close()
         End Try
-        DataGridView1.DataSource = ds1.Tables(0)
-        cnn1 = Nothing
+        DataGridView1.DataSource = ds.Tables(0)
+        cn = Nothing
     End Sub
     Private Sub B2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles B2.Click
-        Dim strSQL1 As String
-        Dim cnn1 As New OleDbConnection()
-        Dim dta1 As OleDbCommand
-        cnn1.ConnectionString = DB_CnStr()
-        cnn1.Open()
+        Dim sqlstr As String
+        Dim cn As New OleDbConnection()
+        Dim cmd As OleDbCommand
+        cn.ConnectionString = DB_CnStr()
+        cn.Open()
         Try
-            strSQL1 = "delete * from shuju"
-            dta1 = New OleDbCommand(strSQL1, cnn1)
-            dta1.ExecuteNonQuery()
+            sqlstr = "delete * from shuju"
+            cmd = New OleDbCommand(sqlstr, cn)
+            cmd.ExecuteNonQuery()
             ' Rows are deleted before the counter restarts at 1, so new Q0 numbers cannot repeat
             ' stored ones.
-            strSQL1 = "Alter TABLE shuju Alter COLUMN q0 COUNTER (1, 1)"
-            dta1 = New OleDbCommand(strSQL1, cnn1)
-            dta1.ExecuteNonQuery()
+            sqlstr = "Alter TABLE shuju Alter COLUMN q0 COUNTER (1, 1)"
+            cmd = New OleDbCommand(sqlstr, cn)
+            cmd.ExecuteNonQuery()
         Finally
-            cnn1.Close()
+            cn.Close()
         End Try
-        cnn1 = Nothing
+        cn = Nothing
         Me.ShujuTableAdapter.Fill(Me.DbDataSet.shuju)
         DataGridView1.DataSource = Nothing
         QiShu()
