@@ -7,9 +7,9 @@ Partial Public Class Form2
     ''' </summary>
     Const Int_SmallSize As Integer = 2560
     ''' <summary>
-    ''' Longest side, in pixels, used by GetMinPic1.
+    ''' Longest side, in pixels, used by GetSmallPic.
     ''' </summary>
-    Const Int_SmallSize1 As Integer = 500
+    Const Int_SmallPicSize As Integer = 500
     Private SoundPlayer As New System.Media.SoundPlayer
 
     ''' <summary>
@@ -256,7 +256,7 @@ Partial Public Class Form2
         ' the order of the placeholders in the SQL.
         sqlstr = "update qnbase set [q16]=? where [q0]=1"
         cmd = New OleDb.OleDbCommand(sqlstr, Cn)
-        cmd.Parameters.AddWithValue("?", CStr(T16.Text()))
+        cmd.Parameters.AddWithValue("?", T16.Text)
         cmd.ExecuteNonQuery()
 
         Cn.Close()
@@ -273,7 +273,7 @@ Partial Public Class Form2
 
         sqlstr = "update qnbase set [q20]=? where [q0]=1"
         cmd = New OleDb.OleDbCommand(sqlstr, Cn)
-        cmd.Parameters.AddWithValue("?", CStr(T20.Text()))
+        cmd.Parameters.AddWithValue("?", T20.Text)
         cmd.ExecuteNonQuery()
 
         Cn.Close()
@@ -336,7 +336,7 @@ Partial Public Class Form2
 
         sqlstr = "update qnbase set [q21]=? where [q0]=1"
         cmd = New OleDb.OleDbCommand(sqlstr, Cn)
-        cmd.Parameters.AddWithValue("?", CStr(sess))
+        cmd.Parameters.AddWithValue("?", sess)
         cmd.ExecuteNonQuery()
 
         Cn.Close()
@@ -405,7 +405,7 @@ Partial Public Class Form2
 
         sqlstr = "update qnbase set [q25]=? where [q0]=1"
         cmd = New OleDb.OleDbCommand(sqlstr, Cn)
-        cmd.Parameters.AddWithValue("?", CStr(T25.Text()))
+        cmd.Parameters.AddWithValue("?", T25.Text)
         cmd.ExecuteNonQuery()
 
         Cn.Close()
@@ -464,7 +464,7 @@ Partial Public Class Form2
 
         sqlstr = "update qnbase set [q26]=? where [q0]=1"
         cmd = New OleDb.OleDbCommand(sqlstr, Cn)
-        cmd.Parameters.AddWithValue("?", CStr(sess))
+        cmd.Parameters.AddWithValue("?", sess)
         cmd.ExecuteNonQuery()
 
         Cn.Close()
@@ -536,7 +536,7 @@ Partial Public Class Form2
 
         sqlstr = "update qnbase set [q1]=? where [q0]=1"
         cmd = New OleDb.OleDbCommand(sqlstr, Cn)
-        cmd.Parameters.AddWithValue("?", CStr(TextBox1.Text()))
+        cmd.Parameters.AddWithValue("?", TextBox1.Text)
         cmd.ExecuteNonQuery()
 
         Cn.Close()
@@ -570,19 +570,19 @@ Partial Public Class Form2
     End Function
 
     ''' <summary>
-    ''' Same as GetMinPic with the Int_SmallSize1 limit.
+    ''' Same as GetMinPic with the Int_SmallPicSize limit.
     ''' </summary>
-    Private Function GetMinPic1(ByVal MaxPic As Image) As Image
-        If MaxPic.Height > Int_SmallSize1 Or MaxPic.Width > Int_SmallSize1 Then '生成缩略图
+    Private Function GetSmallPic(ByVal MaxPic As Image) As Image
+        If MaxPic.Height > Int_SmallPicSize Or MaxPic.Width > Int_SmallPicSize Then '生成缩略图
             Dim Int_X As Integer
             Dim Int_Y As Integer
             If MaxPic.Height > MaxPic.Width Then
                 ' Same scaling with a 500 limit. A 1000×800 picture becomes 500×400.
-                Int_X = MaxPic.Width / (MaxPic.Height / Int_SmallSize1)
-                Int_Y = Int_SmallSize1
+                Int_X = MaxPic.Width / (MaxPic.Height / Int_SmallPicSize)
+                Int_Y = Int_SmallPicSize
             Else
-                Int_X = Int_SmallSize1
-                Int_Y = MaxPic.Height / (MaxPic.Width / Int_SmallSize1)
+                Int_X = Int_SmallPicSize
+                Int_Y = MaxPic.Height / (MaxPic.Width / Int_SmallPicSize)
             End If
             Return New Bitmap(MaxPic, New Size(Int_X, Int_Y)) '以Bitmap载入图片
         Else
@@ -649,7 +649,7 @@ Partial Public Class Form2
 
         sqlstr = "update qnbase set [q2]=? where [q0]=1"
         cmd = New OleDb.OleDbCommand(sqlstr, Cn)
-        cmd.Parameters.AddWithValue("?", CStr(T2.Text()))
+        cmd.Parameters.AddWithValue("?", T2.Text)
         cmd.ExecuteNonQuery()
 
         Cn.Close()
@@ -666,7 +666,7 @@ Partial Public Class Form2
 
         sqlstr = "update qnbase set [q3]=? where [q0]=1"
         cmd = New OleDb.OleDbCommand(sqlstr, Cn)
-        cmd.Parameters.AddWithValue("?", CStr(T3.Text()))
+        cmd.Parameters.AddWithValue("?", T3.Text)
         cmd.ExecuteNonQuery()
 
         Cn.Close()
@@ -741,7 +741,7 @@ Partial Public Class Form2
 
         sqlstr = "update qnbase set [q17]=? where [q0]=1"
         cmd = New OleDb.OleDbCommand(sqlstr, Cn)
-        cmd.Parameters.AddWithValue("?", CStr(T17.Text()))
+        cmd.Parameters.AddWithValue("?", T17.Text)
         cmd.ExecuteNonQuery()
 
         Cn.Close()
@@ -809,7 +809,7 @@ Partial Public Class Form2
 
         sqlstr = "update qnbase set [q8]=? where [q0]=1"
         cmd = New OleDb.OleDbCommand(sqlstr, Cn)
-        cmd.Parameters.AddWithValue("?", CStr(T8.Text()))
+        cmd.Parameters.AddWithValue("?", T8.Text)
         cmd.ExecuteNonQuery()
 
         Cn.Close()

@@ -94,9 +94,9 @@ Partial Public Class Form2
                 Else
                     Dim LujingPic As String = Application.StartupPath & "/images/"
                     Dim ylImg As Image = Image.FromFile(OpenFileDialog1.FileName)
-                    ' Other images go through GetMinPic1 and are saved into images under their
+                    ' Other images go through GetSmallPic and are saved into images under their
                     ' original file name, replacing any file of that name.
-                    Dim sImg As Image = GetMinPic1(ylImg)
+                    Dim sImg As Image = GetSmallPic(ylImg)
                     sImg.Save(LujingPic & Path.GetFileName(OpenFileDialog1.FileName))
                     sImg.Dispose() : ylImg.Dispose()
                     sImg = Nothing
@@ -139,7 +139,7 @@ Partial Public Class Form2
                 Else
                     Dim LujingPic As String = Application.StartupPath & "/images/"
                     Dim ylImg As Image = Image.FromFile(OpenFileDialog1.FileName)
-                    Dim sImg As Image = GetMinPic1(ylImg)
+                    Dim sImg As Image = GetSmallPic(ylImg)
                     sImg.Save(LujingPic & Path.GetFileName(OpenFileDialog1.FileName))
                     sImg.Dispose() : ylImg.Dispose()
                     sImg = Nothing
@@ -344,7 +344,7 @@ Partial Public Class Form2
         Dim Tstr As String
         Dim Ta() As Object
         Dim Tb() As Object
-        Dim i As Object
+        Dim i As Integer
         Dim MyCommand As Data.OleDb.OleDbCommand
         Dim strSQL As String
         ' Tstr starts with the colour in HTML form: a named colour gives e.g. "Red", an unnamed one
@@ -355,11 +355,11 @@ Partial Public Class Form2
         ' piece per property.
         Ta = Split(Mid(FontDialog1.Font.ToString, 2, Len(FontDialog1.Font.ToString) - 2), ",")
         For i = LBound(Ta) To UBound(Ta)
-            Tb = Split(CStr(Ta(CInt(i))), "=")
+            Tb = Split(Ta(i), "=")
             ' Only the text after "=" is kept, with True and False turned into 1 and 0, so the
             ' fields are positional. Red Arial 9pt bold is stored as
             ' "Red,Arial,9,3,134,0,1,0,0,0", and whatever reads q77 depends on this order.
-            Tstr = Tstr & "," & Replace(Replace(CStr(Tb(1)), "True", "1"), "False", "0")
+            Tstr = Tstr & "," & Replace(Replace(Tb(1), "True", "1"), "False", "0")
         Next
         ' The last four fields are always bold, italic, underline and strikeout, appended in that
         ' order.
@@ -564,14 +564,14 @@ Partial Public Class Form2
         Dim Tstr As String
         Dim Ta() As Object
         Dim Tb() As Object
-        Dim i As Object
+        Dim i As Integer
         Dim MyCommand As Data.OleDb.OleDbCommand
         Dim strSQL As String
         Tstr = ColorTranslator.ToHtml(FontDialog1.Color)
         Ta = Split(Mid(FontDialog1.Font.ToString, 2, Len(FontDialog1.Font.ToString) - 2), ",")
         For i = LBound(Ta) To UBound(Ta)
-            Tb = Split(CStr(Ta(CInt(i))), "=")
-            Tstr = Tstr & "," & Replace(Replace(CStr(Tb(1)), "True", "1"), "False", "0")
+            Tb = Split(Ta(i), "=")
+            Tstr = Tstr & "," & Replace(Replace(Tb(1), "True", "1"), "False", "0")
         Next
         If FontDialog1.Font.Bold = True Then
             Tstr = Tstr & ",1"

@@ -226,11 +226,11 @@ Partial Public Class Form2
                     T122.Text = Microsoft.VisualBasic.Right(Replace(OpenFileDialog1.FileName, Application.StartupPath, ""), Len(Replace(OpenFileDialog1.FileName, Application.StartupPath, "")) - 1)
                 Else
                     Dim filePath As String = Application.StartupPath() & "/images/"
-                    ' Pictures from elsewhere are passed through GetMinPic1 and saved under the
+                    ' Pictures from elsewhere are passed through GetSmallPic and saved under the
                     ' same file name in the program's images folder. A file of that name already
                     ' there becomes the target of the save.
                     Dim src As Image = Image.FromFile(OpenFileDialog1.FileName)
-                    Dim img As Image = GetMinPic1(src)
+                    Dim img As Image = GetSmallPic(src)
                     img.Save(filePath & System.IO.Path.GetFileName(OpenFileDialog1.FileName))
                     img.Dispose() : src.Dispose()
                     img = Nothing
@@ -400,7 +400,7 @@ Partial Public Class Form2
                 Else
                     Dim filePath As String = Application.StartupPath() & "/images/"
                     Dim src As Image = Image.FromFile(OpenFileDialog1.FileName)
-                    Dim img As Image = GetMinPic1(src)
+                    Dim img As Image = GetSmallPic(src)
                     img.Save(filePath & System.IO.Path.GetFileName(OpenFileDialog1.FileName))
                     img.Dispose() : src.Dispose()
                     img = Nothing
@@ -553,7 +553,7 @@ Partial Public Class Form2
                 Else
                     Dim filePath As String = Application.StartupPath() & "/images/"
                     Dim src As Image = Image.FromFile(OpenFileDialog1.FileName)
-                    Dim img As Image = GetMinPic1(src)
+                    Dim img As Image = GetSmallPic(src)
                     img.Save(filePath & System.IO.Path.GetFileName(OpenFileDialog1.FileName))
                     img.Dispose() : src.Dispose()
                     img = Nothing

@@ -649,10 +649,10 @@ Partial Public Class Form2
                 Else
                     Dim tmp As String
                     tmp = Application.StartupPath & "/images/"
-                    ' Any other picture is resized by GetMinPic1 and saved in the images folder
+                    ' Any other picture is resized by GetSmallPic and saved in the images folder
                     ' under its own file name, replacing a file of that name already there.
                     Dim src As Image = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
-                    Dim img As Image = GetMinPic1(src)
+                    Dim img As Image = GetSmallPic(src)
                     img.Save(tmp & System.IO.Path.GetFileName(OpenFileDialog1.FileName))
                     img.Dispose() : src.Dispose()
                     img = Nothing
