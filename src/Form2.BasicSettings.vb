@@ -19,29 +19,29 @@ Partial Public Class Form2
     Private Sub TJ39_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TJ39.TextChanged
         Dim Cn As OleDb.OleDbConnection
         Dim cmd As OleDb.OleDbCommand
-        Dim sess As String
+        Dim txt As String
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
-        sess = TJ39.Text
-        If IsDBNull(sess) Then
-            sess = ""
-        ElseIf Not ShiZhengShu(sess) Then
-            sess = ""
+        txt = TJ39.Text
+        If IsDBNull(txt) Then
+            txt = ""
+        ElseIf Not ShiZhengShu(txt) Then
+            txt = ""
         Else
             ' CInt rounds halves to even: "2.5" gives 2, "3.5" gives 4, "1.6" gives 2. Numeric
             ' text beyond the Integer range was cleared above.
-            sess = CInt(sess)
+            txt = CInt(txt)
         End If
         ' Writing back raises TextChanged again when the text differs. The nested call sees the
         ' cleaned value and saves it, then this call saves the same value. Equal text raises no
         ' event, so it stops after one level.
-        TJ39.Text = sess
+        TJ39.Text = txt
 
         ' Prize-tier limits go to the jiangxiang row chosen by JiangXiangID, not to qnbase.
-        sess = "update jiangxiang set [q39]='" + TJ39.Text + "' where [q0]=" + CStr(JiangXiangID) + ""
-        cmd = New OleDb.OleDbCommand(sess, Cn)
+        txt = "update jiangxiang set [q39]='" + TJ39.Text + "' where [q0]=" + CStr(JiangXiangID) + ""
+        cmd = New OleDb.OleDbCommand(txt, Cn)
         cmd.ExecuteNonQuery()
 
         Cn.Close()
@@ -51,23 +51,23 @@ Partial Public Class Form2
     Private Sub TJ40_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TJ40.TextChanged
         Dim Cn As OleDb.OleDbConnection
         Dim cmd As OleDb.OleDbCommand
-        Dim sess As String
+        Dim txt As String
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
-        sess = TJ40.Text
-        If IsDBNull(sess) Then
-            sess = ""
-        ElseIf Not ShiZhengShu(sess) Then
-            sess = ""
+        txt = TJ40.Text
+        If IsDBNull(txt) Then
+            txt = ""
+        ElseIf Not ShiZhengShu(txt) Then
+            txt = ""
         Else
-            sess = CInt(sess)
+            txt = CInt(txt)
         End If
-        TJ40.Text = sess
+        TJ40.Text = txt
 
-        sess = "update jiangxiang set [q40]='" + TJ40.Text + "' where [q0]=" + CStr(JiangXiangID) + ""
-        cmd = New OleDb.OleDbCommand(sess, Cn)
+        txt = "update jiangxiang set [q40]='" + TJ40.Text + "' where [q0]=" + CStr(JiangXiangID) + ""
+        cmd = New OleDb.OleDbCommand(txt, Cn)
         cmd.ExecuteNonQuery()
 
         Cn.Close()
@@ -77,29 +77,29 @@ Partial Public Class Form2
     Private Sub TJ41_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TJ41.TextChanged
         Dim Cn As OleDb.OleDbConnection
         Dim cmd As OleDb.OleDbCommand
-        Dim sess As String
+        Dim txt As String
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
 
         ' q41 ends up as one of three things: empty, "r", or integer text. Any other non-numeric
         ' entry is turned into "r" rather than cleared.
-        sess = TJ41.Text
-        If IsDBNull(sess) Then
-            sess = ""
-        ElseIf sess = "" Then
-            sess = ""
-        ElseIf sess = "r" Then
-            sess = "r"
-        ElseIf Not ShiZhengShu(sess) Then
-            sess = "r"
+        txt = TJ41.Text
+        If IsDBNull(txt) Then
+            txt = ""
+        ElseIf txt = "" Then
+            txt = ""
+        ElseIf txt = "r" Then
+            txt = "r"
+        ElseIf Not ShiZhengShu(txt) Then
+            txt = "r"
         Else
-            sess = CInt(sess)
+            txt = CInt(txt)
         End If
-        TJ41.Text = sess
+        TJ41.Text = txt
 
-        sess = "update jiangxiang set [q41]='" + TJ41.Text + "' where [q0]=" + CStr(JiangXiangID) + ""
-        cmd = New OleDb.OleDbCommand(sess, Cn)
+        txt = "update jiangxiang set [q41]='" + TJ41.Text + "' where [q0]=" + CStr(JiangXiangID) + ""
+        cmd = New OleDb.OleDbCommand(txt, Cn)
         cmd.ExecuteNonQuery()
 
         Cn.Close()
@@ -177,16 +177,16 @@ Partial Public Class Form2
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
-        Dim sess As String
-        sess = T42.Text
-        If IsDBNull(sess) Then
-            sess = ""
-        ElseIf Not ShiZhengShu(sess) Then
-            sess = ""
+        Dim txt As String
+        txt = T42.Text
+        If IsDBNull(txt) Then
+            txt = ""
+        ElseIf Not ShiZhengShu(txt) Then
+            txt = ""
         Else
-            sess = CInt(sess)
+            txt = CInt(txt)
         End If
-        T42.Text = sess
+        T42.Text = txt
 
         Dim sqlstr As String
         sqlstr = "update qnbase set [q42]='" + T42.Text + "' where [q0]=1"
@@ -204,16 +204,16 @@ Partial Public Class Form2
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
-        Dim sess As String
-        sess = T43.Text
-        If IsDBNull(sess) Then
-            sess = ""
-        ElseIf Not ShiZhengShu(sess) Then
-            sess = ""
+        Dim txt As String
+        txt = T43.Text
+        If IsDBNull(txt) Then
+            txt = ""
+        ElseIf Not ShiZhengShu(txt) Then
+            txt = ""
         Else
-            sess = CInt(sess)
+            txt = CInt(txt)
         End If
-        T43.Text = sess
+        T43.Text = txt
 
         Dim sqlstr As String
         sqlstr = "update qnbase set [q43]='" + T43.Text + "' where [q0]=1"
@@ -297,9 +297,9 @@ Partial Public Class Form2
         B21.ForeColor = FontDialog1.Color
 
         Dim i
-        Dim sess As String
+        Dim txt As String
         ' A named colour is stored by name, "Red", and an unnamed one as "#0A141E", without commas.
-        sess = ColorTranslator.ToHtml(FontDialog1.Color)
+        txt = ColorTranslator.ToHtml(FontDialog1.Color)
 
         Dim VV, V As Object()
         ' Font.ToString gives "[Font: Name=Arial, Size=12, Units=3, GdiCharSet=1,
@@ -310,33 +310,33 @@ Partial Public Class Form2
         VV = Split(Mid(FontDialog1.Font.ToString, 2, Len(FontDialog1.Font.ToString) - 2), ",")
         For i = LBound(VV) To UBound(VV)
             V = Split(VV(i), "=")
-            sess = sess + "," + Replace(Replace(V(1), "True", "1"), "False", "0")
+            txt = txt + "," + Replace(Replace(V(1), "True", "1"), "False", "0")
         Next
 
         If FontDialog1.Font.Bold Then '粗体
-            sess = sess + ",1"
+            txt = txt + ",1"
         Else
-            sess = sess + ",0"
+            txt = txt + ",0"
         End If
         If FontDialog1.Font.Italic Then '斜体
-            sess = sess + ",1"
+            txt = txt + ",1"
         Else
-            sess = sess + ",0"
+            txt = txt + ",0"
         End If
         If FontDialog1.Font.Underline Then '下划线
-            sess = sess + ",1"
+            txt = txt + ",1"
         Else
-            sess = sess + ",0"
+            txt = txt + ",0"
         End If
         If FontDialog1.Font.Strikeout Then '删除线
-            sess = sess + ",1"
+            txt = txt + ",1"
         Else
-            sess = sess + ",0"
+            txt = txt + ",0"
         End If
 
         sqlstr = "update qnbase set [q21]=? where [q0]=1"
         cmd = New OleDb.OleDbCommand(sqlstr, Cn)
-        cmd.Parameters.AddWithValue("?", sess)
+        cmd.Parameters.AddWithValue("?", txt)
         cmd.ExecuteNonQuery()
 
         Cn.Close()
@@ -349,16 +349,16 @@ Partial Public Class Form2
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
-        Dim sess As String
-        sess = T23.Text
-        If IsDBNull(sess) Then
-            sess = ""
-        ElseIf Not ShiZhengShu(sess) Then
-            sess = ""
+        Dim txt As String
+        txt = T23.Text
+        If IsDBNull(txt) Then
+            txt = ""
+        ElseIf Not ShiZhengShu(txt) Then
+            txt = ""
         Else
-            sess = CInt(sess)
+            txt = CInt(txt)
         End If
-        T23.Text = sess
+        T23.Text = txt
 
         Dim sqlstr As String
         sqlstr = "update qnbase set [q23]='" + T23.Text + "' where [q0]=1"
@@ -375,16 +375,16 @@ Partial Public Class Form2
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
-        Dim sess As String
-        sess = T24.Text
-        If IsDBNull(sess) Then
-            sess = ""
-        ElseIf Not ShiZhengShu(sess) Then
-            sess = ""
+        Dim txt As String
+        txt = T24.Text
+        If IsDBNull(txt) Then
+            txt = ""
+        ElseIf Not ShiZhengShu(txt) Then
+            txt = ""
         Else
-            sess = CInt(sess)
+            txt = CInt(txt)
         End If
-        T24.Text = sess
+        T24.Text = txt
 
         Dim sqlstr As String
         sqlstr = "update qnbase set [q24]='" + T24.Text + "' where [q0]=1"
@@ -428,8 +428,8 @@ Partial Public Class Form2
         B26.ForeColor = FontDialog1.Color
 
         Dim i
-        Dim sess As String
-        sess = ColorTranslator.ToHtml(FontDialog1.Color)
+        Dim txt As String
+        txt = ColorTranslator.ToHtml(FontDialog1.Color)
 
         Dim VV, V As Object()
         ' Same layout as q21: colour, the five Font.ToString values, then the bold, italic,
@@ -437,34 +437,34 @@ Partial Public Class Form2
         VV = Split(Mid(FontDialog1.Font.ToString, 2, Len(FontDialog1.Font.ToString) - 2), ",")
         For i = LBound(VV) To UBound(VV)
             V = Split(VV(i), "=")
-            sess = sess + "," + Replace(Replace(V(1), "True", "1"), "False", "0")
+            txt = txt + "," + Replace(Replace(V(1), "True", "1"), "False", "0")
         Next
 
         If FontDialog1.Font.Bold Then '粗体
-            sess = sess + ",1"
+            txt = txt + ",1"
         Else
-            sess = sess + ",0"
+            txt = txt + ",0"
         End If
         If FontDialog1.Font.Italic Then '斜体
-            sess = sess + ",1"
+            txt = txt + ",1"
         Else
-            sess = sess + ",0"
+            txt = txt + ",0"
         End If
         If FontDialog1.Font.Underline Then '下划线
-            sess = sess + ",1"
+            txt = txt + ",1"
         Else
-            sess = sess + ",0"
+            txt = txt + ",0"
         End If
         If FontDialog1.Font.Strikeout Then '删除线
-            sess = sess + ",1"
+            txt = txt + ",1"
         Else
-            sess = sess + ",0"
+            txt = txt + ",0"
         End If
 
 
         sqlstr = "update qnbase set [q26]=? where [q0]=1"
         cmd = New OleDb.OleDbCommand(sqlstr, Cn)
-        cmd.Parameters.AddWithValue("?", sess)
+        cmd.Parameters.AddWithValue("?", txt)
         cmd.ExecuteNonQuery()
 
         Cn.Close()
@@ -477,16 +477,16 @@ Partial Public Class Form2
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
-        Dim sess As String
-        sess = T28.Text
-        If IsDBNull(sess) Then
-            sess = ""
-        ElseIf Not ShiZhengShu(sess) Then
-            sess = ""
+        Dim txt As String
+        txt = T28.Text
+        If IsDBNull(txt) Then
+            txt = ""
+        ElseIf Not ShiZhengShu(txt) Then
+            txt = ""
         Else
-            sess = CInt(sess)
+            txt = CInt(txt)
         End If
-        T28.Text = sess
+        T28.Text = txt
 
         Dim sqlstr As String
         sqlstr = "update qnbase set [q28]='" + T28.Text + "' where [q0]=1"
@@ -503,16 +503,16 @@ Partial Public Class Form2
         Cn = New OleDb.OleDbConnection
         Cn.ConnectionString = DB_CnStr()
         Cn.Open()
-        Dim sess As String
-        sess = T29.Text
-        If IsDBNull(sess) Then
-            sess = ""
-        ElseIf Not ShiZhengShu(sess) Then
-            sess = ""
+        Dim txt As String
+        txt = T29.Text
+        If IsDBNull(txt) Then
+            txt = ""
+        ElseIf Not ShiZhengShu(txt) Then
+            txt = ""
         Else
-            sess = CInt(sess)
+            txt = CInt(txt)
         End If
-        T29.Text = sess
+        T29.Text = txt
 
         Dim sqlstr As String
         sqlstr = "update qnbase set [q29]='" + T29.Text + "' where [q0]=1"
